@@ -20,6 +20,8 @@ Public Class Frm_repsale
     Private Sub Frm_repsale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mFormtext = Me.Text
 
+        SetLanguage()
+        CleckPermission()
         ClearText()
     End Sub
 
