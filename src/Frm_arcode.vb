@@ -139,11 +139,20 @@ Public Class Frm_arcode
             Exit Sub
         End If
 
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         myDbType = Nothing
         Dim Mycommand As String = ""
-        Dim myTran As OleDbTransaction = Nothing
+        Dim myTran As Object = Nothing
         Try
 
             With myConn
@@ -166,7 +175,7 @@ Public Class Frm_arcode
                 .Transaction = myTran
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Arcode", Me.TxtArcode.Text)
-                Dim myReader As OleDbDataReader = .ExecuteReader
+                Dim myReader As Object = .ExecuteReader
 
                 myReader.Read()
                 ' HasRows reports whether the query matched at all, independent of the Read call
@@ -249,11 +258,20 @@ Public Class Frm_arcode
             Exit Sub
         End If
 
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         myDbType = Nothing
         Dim Mycommand As String = ""
-        Dim myTran As OleDbTransaction = Nothing
+        Dim myTran As Object = Nothing
         Try
 
             With myConn
@@ -276,7 +294,7 @@ Public Class Frm_arcode
                 .Transaction = myTran
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Arcode", Me.TxtArcode.Text)
-                Dim myReader As OleDbDataReader = .ExecuteReader
+                Dim myReader As Object = .ExecuteReader
 
                 myReader.Read()
                 ' Editing needs an existing row with this code. A new code must be saved in Add
@@ -365,10 +383,19 @@ Public Class Frm_arcode
             Exit Sub
         End If
 
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         Dim Mycommand As String = ""
-        Dim myTran As OleDbTransaction = Nothing
+        Dim myTran As Object = Nothing
         Try
 
             With myConn
@@ -390,7 +417,7 @@ Public Class Frm_arcode
                 .Transaction = myTran
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Arcode", Me.TxtArcode.Text)
-                Dim myReader As OleDbDataReader = .ExecuteReader
+                Dim myReader As Object = .ExecuteReader
 
                 myReader.Read()
                 If Not myReader.HasRows Then
@@ -460,7 +487,14 @@ Public Class Frm_arcode
 
         End If
 
-        myConn = New OleDbConnection
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+            Case 1
+                myConn = New SqlClient.SqlConnection
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+        End Select
         Dim myReport As New Stimulsoft.Report.StiReport
         ' The report layout file is loaded from myReportPath on every print or design.
         Dim myReportFile As String = myReportPath & "\Rep_arcode.mrt"
@@ -478,8 +512,18 @@ Public Class Frm_arcode
 
             mCommand = "Select * From Arcode Where Arcode =? "
 
-            myAdapter = New OleDbDataAdapter
-            Dim mSelectCmd As New OleDbCommand(mCommand, myConn)
+            Dim mSelectCmd As Object = Nothing
+            Select Case myDatabasetype
+                Case 0
+                    myAdapter = New OleDbDataAdapter
+                    mSelectCmd = New OleDbCommand(mCommand, myConn)
+                Case 1
+                    myAdapter = New SqlClient.SqlDataAdapter
+                    mSelectCmd = New SqlClient.SqlCommand(mCommand, myConn)
+                Case 2
+                    myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
+                    mSelectCmd = New MySql.Data.MySqlClient.MySqlCommand(mCommand, myConn)
+            End Select
             mSelectCmd.Parameters.AddWithValue("@Arcode", Me.TxtArcode.Text)
             myAdapter.SelectCommand = mSelectCmd
 
@@ -559,8 +603,17 @@ Public Class Frm_arcode
             Exit Sub
         End If
 
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         Dim Mycommand As String = ""
         Try
 
@@ -580,7 +633,7 @@ Public Class Frm_arcode
                 .Connection = myConn
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Arcode", SeekCode)
-                Dim myReader As OleDbDataReader = .ExecuteReader
+                Dim myReader As Object = .ExecuteReader
 
                 myReader.Read()
                 Dim mCheckData As String = ""

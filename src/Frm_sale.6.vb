@@ -178,14 +178,23 @@ Partial Public Class Frm_sale
     End Sub
 
     Private Sub ShowArcode(ByVal SeekCode As String)
-        Dim myDr As OleDbDataReader
+        Dim myDr As Object
         Dim strSQL As String
         Dim Temp As String
         ' An empty code returns without touching the customer fields.
         If SeekCode.Length = 0 Then Exit Sub
         'กำหนด 
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlConnection
+                myCmd = New SqlCommand
+            Case 2
+                myConn = New MySqlConnection
+                myCmd = New MySqlCommand
+        End Select
         strSQL = ""
         Try
             If myConn.State = ConnectionState.Open Then myConn.Close()
@@ -226,7 +235,7 @@ Partial Public Class Frm_sale
     End Sub
 
     Private Sub ShowStcode(ByVal SeekCode As String)
-        Dim myDr As OleDbDataReader
+        Dim myDr As Object
         Dim strSQL As String
         Dim Temp, Stcode, Oldvalue As String
         Dim Amount As Decimal
@@ -240,8 +249,17 @@ Partial Public Class Frm_sale
         mChkLoop = False
 
         'กำหนด Connection String
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlConnection
+                myCmd = New SqlCommand
+            Case 2
+                myConn = New MySqlConnection
+                myCmd = New MySqlCommand
+        End Select
         Try
             If myConn.State = ConnectionState.Open Then myConn.Close()
             myConn.ConnectionString = myStrConn

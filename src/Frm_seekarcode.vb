@@ -20,7 +20,14 @@ Public Class Frm_seekarcode
         SeekData()
     End Sub
     Sub SeekData()
-        myConn = New OleDbConnection()
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection()
+            Case 1
+                myConn = New SqlClient.SqlConnection()
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection()
+        End Select
         Dim strDATA As String = ""
         If RadioButton1.Checked = True Then
             strDATA = "Select * From Arcode Where Arname Like ?  "
@@ -39,8 +46,18 @@ Public Class Frm_seekarcode
                 .Open()
             End With
 
-            myAdapter = New OleDbDataAdapter()
-            Dim myCmd As OleDbCommand = New OleDbCommand(strDATA, myConn)
+            Dim myCmd As Object = Nothing
+            Select Case myDatabasetype
+                Case 0
+                    myAdapter = New OleDbDataAdapter()
+                    myCmd = New OleDbCommand(strDATA, myConn)
+                Case 1
+                    myAdapter = New SqlClient.SqlDataAdapter()
+                    myCmd = New SqlClient.SqlCommand(strDATA, myConn)
+                Case 2
+                    myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter()
+                    myCmd = New MySql.Data.MySqlClient.MySqlCommand(strDATA, myConn)
+            End Select
             ' OleDb binds parameters by position to each ?, so the name is not used. The %
             ' wrapping matches anywhere, so "som" becomes "%som%" and empty text lists every
             ' customer.

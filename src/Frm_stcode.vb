@@ -112,8 +112,8 @@ Public Class Frm_stcode
 
     Private Sub AddData()
         Dim mySelect As String
-        Dim drStcode As OleDbDataReader
-        Dim trStcode As OleDbTransaction = Nothing
+        Dim drStcode As Object
+        Dim trStcode As Object = Nothing
 
         If mCanadd = "N" Then
             Exit Sub
@@ -132,8 +132,17 @@ Public Class Frm_stcode
         If MessageBox.Show(StddMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         Dim dbTypeDefault As OleDbType = Nothing
         myDbType = dbTypeDefault
         mySelect = ""
@@ -223,8 +232,8 @@ Public Class Frm_stcode
     ''' </summary>
     Private Sub EditData()
         Dim mySelect As String
-        Dim drStcode As OleDbDataReader
-        Dim trStcode As OleDbTransaction = Nothing
+        Dim drStcode As Object
+        Dim trStcode As Object = Nothing
         If mCanedit = "N" Then
             Exit Sub
         End If
@@ -242,8 +251,17 @@ Public Class Frm_stcode
         If MessageBox.Show(mEditMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         Dim dbTypeDefault As OleDbType = Nothing
         myDbType = dbTypeDefault
         mySelect = ""
@@ -323,8 +341,8 @@ Public Class Frm_stcode
 
     Private Sub DeleteData()
         Dim mySelect As String
-        Dim drStcode As OleDbDataReader
-        Dim trStcode As OleDbTransaction = Nothing
+        Dim drStcode As Object
+        Dim trStcode As Object = Nothing
         If mCandelete = "N" Then
             Exit Sub
         End If
@@ -337,8 +355,17 @@ Public Class Frm_stcode
         If MessageBox.Show(mDeleteMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         mySelect = ""
         Try
 
@@ -427,7 +454,14 @@ Public Class Frm_stcode
                 Exit Sub
             End If
         End If
-        myConn = New OleDbConnection
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+            Case 1
+                myConn = New SqlClient.SqlConnection
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+        End Select
         myReport = New StiReport()
         Reportfile = myReportPath & "\Rep_stcode.mrt"
         mySelect = ""
@@ -440,8 +474,17 @@ Public Class Frm_stcode
             End With
 
             mySelect = "Select * From Stcode Order By Stcode"
-            myAdapter = New OleDbDataAdapter
-            myAdapter.SelectCommand = New OleDbCommand(mySelect, myConn)
+            Select Case myDatabasetype
+                Case 0
+                    myAdapter = New OleDbDataAdapter
+                    myAdapter.SelectCommand = New OleDbCommand(mySelect, myConn)
+                Case 1
+                    myAdapter = New SqlClient.SqlDataAdapter
+                    myAdapter.SelectCommand = New SqlClient.SqlCommand(mySelect, myConn)
+                Case 2
+                    myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
+                    myAdapter.SelectCommand = New MySql.Data.MySqlClient.MySqlCommand(mySelect, myConn)
+            End Select
             myStcodeDataset = New DataSet
             ' RegData registers the dataset's tables by name, so the table name "Stcode" is what
             ' the report layout binds to.
@@ -510,13 +553,22 @@ Public Class Frm_stcode
     Private Sub ShowStcode(ByVal SeekCode As String)
         Dim mySelect As String
         Dim dsStcode As DataSet
-        Dim drStcode As OleDbDataReader
+        Dim drStcode As Object
         Dim Mysubstr, subsubstr As String
         If SeekCode.Length = 0 Then
             Exit Sub
         End If
-        myConn = New OleDbConnection
-        myCmd = New OleDbCommand
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+                myCmd = New OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
         mySelect = ""
         Try
 

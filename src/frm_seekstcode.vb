@@ -18,7 +18,14 @@ Public Class Frm_seekstcode
         SeekData()
     End Sub
     Private Sub SeekData()
-        myConn = New OleDbConnection
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDbConnection
+            Case 1
+                myConn = New SqlClient.SqlConnection
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+        End Select
         Dim mySQL As String = ""
         If RadioButton1.Checked = True Then
             mySQL = "Select * From Stcode Where Stdes Like ?  "
@@ -34,8 +41,18 @@ Public Class Frm_seekstcode
                 .ConnectionString = myStrConn
                 .Open()
             End With
-            myAdapter = New OleDbDataAdapter
-            Dim myCmd As New OleDbCommand(mySQL, myConn)
+            Dim myCmd As Object = Nothing
+            Select Case myDatabasetype
+                Case 0
+                    myAdapter = New OleDbDataAdapter
+                    myCmd = New OleDbCommand(mySQL, myConn)
+                Case 1
+                    myAdapter = New SqlClient.SqlDataAdapter
+                    myCmd = New SqlClient.SqlCommand(mySQL, myConn)
+                Case 2
+                    myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
+                    myCmd = New MySql.Data.MySqlClient.MySqlCommand(mySQL, myConn)
+            End Select
             ' OLE DB binds ? placeholders by position, not by name, so this must stay the only
             ' parameter. The text is wrapped in % for a substring match: "ab" becomes "%ab%", and
             ' empty text becomes "%%", which matches every row with a non-null value.
