@@ -114,6 +114,17 @@ Public Module Ui
         Loop
     End Sub
 
+    ''' <summary>Calls control's protected On... method, as the user's action would.</summary>
+    Public Sub Raise(control As Object, method As String, args As EventArgs)
+        Dim m = control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        m.Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Presses key on control (the form, for its KeyPreview handlers).</summary>
+    Public Sub Key(control As Object, k As Keys)
+        Raise(control, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
     ''' <summary>The open form of type T, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
@@ -132,11 +143,10 @@ Public Module Ui
         Return main
     End Function
 
-    Public Const ConnText As String = "Server=127.0.0.1;Port=3306;Database=zendavio;Uid=zendavio;Pwd=zendavio;"
-
-    ''' <summary>Runs sql on the test database and returns the first value, if any.</summary>
+    ''' <summary>Runs sql on the database that DatabaseOption.txt beside the program names.</summary>
     Public Function Db(sql As String) As Object
-        Using c As New MySqlConnection(ConnText)
+        Dim o = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "DatabaseOption.txt"))
+        Using c As New MySqlConnection($"Server={o(2)};Database={o(3)};Uid={o(4)};Pwd={o(5)};")
             c.Open()
             Using cmd As New MySqlCommand(sql, c)
                 Return cmd.ExecuteScalar()

@@ -1,0 +1,14 @@
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub StartConnectsAndLoadsCompany()
+        Ui.Run(Sub()
+                   ResetDb()
+                   Db("UPDATE Company SET Companyname = 'Test Co'")
+                   Dim main = Connect()
+                   Assert.StartsWith("C : Connect status : MySQL [ Server Name : 127.0.0.1 ]", main.LabelStatus.Text)
+                   Assert.Equal("Test Co", myCompanyName)
+               End Sub)
+    End Sub
+
+End Class
