@@ -4,11 +4,6 @@
 ''' </summary>
 Public Class CompanyTests
 
-    Private Function OpenTile(Of T As Form)(tile As String) As T
-        DirectCast(Connect().TileControl.Controls(tile), Button).PerformClick()
-        Return OpenForm(Of T)()
-    End Function
-
     <Fact>
     Public Sub C1_ShowsCompanyAndDocno()
         Ui.Run(Sub()

@@ -7,12 +7,6 @@ Public Class CustomerProductTests
     Private Const NotFoundAr As String = "ไม่พบข้อมูล โปรดตรวจสอบ !"
     Private Const NotFoundSt As String = "ไม่พบข้ออมูล โปรดตรวจสอบ !"
 
-    ''' <summary>Clicks the main window's tile as the user does and returns the screen it opens.</summary>
-    Private Function OpenTile(Of T As Form)(tile As String) As T
-        DirectCast(Connect().TileControl.Controls(tile), Button).PerformClick()
-        Return OpenForm(Of T)()
-    End Function
-
     Private Function Customer() As Frm_arcode
         Return OpenTile(Of Frm_arcode)("TileItemArcode")
     End Function

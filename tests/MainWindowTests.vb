@@ -9,6 +9,7 @@ Public Class MainWindowTests
                    ResetDb()
                    Db("UPDATE Company SET Companyname = 'Test Co'")
                    Dim main = Connect()
+                   Reconnect(main)
                    Assert.StartsWith("C : Connect status : MySQL [ Server Name : 127.0.0.1 ]", main.LabelStatus.Text)
                    Assert.Equal("Test Co", myCompanyName)
                End Sub)
@@ -134,6 +135,18 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ''' <summary>M8: the Music tile plays music.mp3 beside the program; a second click stops it.</summary>
+    <Fact>
+    Public Sub MusicTilePlaysAndStops()
+        Ui.Run(Sub()
+                   Dim main = Connect()
+                   Tile(main, "TileItemMusic")
+                   Assert.Equal("Playing: music.mp3", main.WindowsMediaPlayer.Controls(0).Text)
+                   Tile(main, "TileItemMusic")
+                   Assert.Equal("Stopped", main.WindowsMediaPlayer.Controls(0).Text)
+               End Sub)
+    End Sub
+
     ''' <summary>M9: the Exit tile closes the main window.</summary>
     <Fact>
     Public Sub ExitTileClosesTheProgram()
@@ -149,11 +162,6 @@ Public Class MainWindowTests
                        Reconnect(main)
                    End Try
                End Sub)
-    End Sub
-
-    ''' <summary>Clicks the tile of the item named name, as the user does.</summary>
-    Private Sub Tile(main As Frm_freebill, name As String)
-        CType(main.TileControl.Controls(name), Button).PerformClick()
     End Sub
 
     ''' <summary>The names of the open forms other than message boxes, sorted.</summary>

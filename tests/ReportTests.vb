@@ -16,8 +16,7 @@ Public Class ReportTests
         Db("INSERT INTO Salehead (Docno, Days, Taxtype, Saletype, Totalall) VALUES " &
            "('A', '2024-03-01', '1', '1', 107), ('B', '2024-03-02', '2', '2', 214), ('C', '2024-04-01', '2', '2', 321)")
         If more IsNot Nothing Then Db(more)
-        DirectCast(Connect().TileControl.Controls("TileItemReport"), Button).PerformClick()
-        Return OpenForm(Of Frm_repsale)()
+        Return OpenTile(Of Frm_repsale)("TileItemReport")
     End Function
 
     ''' <summary>Sets the range, presses Print and returns the preview's text, or Nothing when none opened.</summary>

@@ -125,6 +125,17 @@ Public Module Ui
         Raise(control, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>Clicks the main window's tile of the item named name, as the user does.</summary>
+    Public Sub Tile(main As Frm_freebill, name As String)
+        CType(main.TileControl.Controls(name), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Clicks the connected main window's tile and returns the screen it opens.</summary>
+    Public Function OpenTile(Of T As Form)(name As String) As T
+        Tile(Connect(), name)
+        Return OpenForm(Of T)()
+    End Function
+
     ''' <summary>The open form of type T, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
