@@ -42,7 +42,7 @@ Partial Public Class Frm_sale
         GridView.MoveFirst()
 
         ' The loop stops at the first row with a description. j ends above zero only when the grid
-        ' has rows and every one is blank. An empty grid passes with j = 0.
+        ' has rows and every one is blank; an empty grid is checked by its row count.
         For i = 0 To GridView.RowCount - 1
             If GridView.GetFocusedRowCellValue("Stdes") = "" Then
                 j = j + 1
@@ -58,7 +58,7 @@ Partial Public Class Frm_sale
         GridView.MoveFirst()
 
 
-        If j > 0 Then
+        If j > 0 Or GridView.RowCount = 0 Then
             MessageBox.Show(mWarningMsg2, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If

@@ -76,7 +76,7 @@ Partial Public Class Frm_sale
             End If
         End If
 
-        If j > 0 Then
+        If j > 0 Or GridView.RowCount = 0 Then
             MessageBox.Show(mWarningMsg2, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
