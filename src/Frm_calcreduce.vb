@@ -35,6 +35,7 @@ Public Class Frm_calcreduce
             SendKeys.SendWait("+{Tab}")
         ElseIf e.KeyCode = Keys.F2 Then
             myFormParameterStrA = Calc.Text
+            myFormParameterStrB = 0
             Me.Close()
         ElseIf e.KeyCode = Keys.F9 Then
             Me.Close()

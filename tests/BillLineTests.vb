@@ -5,11 +5,6 @@
 ''' </summary>
 Public Class BillLineTests
 
-    Private Function Bill() As Frm_sale
-        DirectCast(Connect().TileControl.Controls("TileItemBill"), Button).PerformClick()
-        Return OpenForm(Of Frm_sale)()
-    End Function
-
     ''' <summary>Types value into the focused line's cell of column, as the user's edit does.</summary>
     Private Sub Cell(b As Frm_sale, column As String, value As Object)
         b.GridView.SetFocusedRowCellValue(b.GridView.Columns(column), value)
@@ -29,17 +24,6 @@ Public Class BillLineTests
         Cell(b, "Price", price)
     End Sub
 
-    ''' <summary>In the search dialog of type T: searches for text, double-clicks the first row.</summary>
-    Private Sub PickInSearch(Of T As Form)(text As String)
-        OnOpen(Function(f)
-                   If Not TypeOf f Is T Then Return False
-                   f.Controls.Find("TxtSeek", True)(0).Text = text
-                   DirectCast(f.Controls.Find("BtnSeek", True)(0), Button).PerformClick()
-                   Raise(f.Controls.Find("GridControl", True)(0).Controls(0), "OnDoubleClick", EventArgs.Empty)
-                   Return True
-               End Function)
-    End Sub
-
     Private mCalcShown As String
 
     ''' <summary>
@@ -54,7 +38,7 @@ Public Class BillLineTests
                    Dim c = DirectCast(f, Frm_calcreduce)
                    mCalcShown = c.Calc.Text & "|" & c.TxtAmount.Value
                    c.Calc.Text = calc
-                   DirectCast(c.Controls.Find(button, True)(0), Button).PerformClick()
+                   If button = "F2" Then Key(c, Keys.F2) Else DirectCast(c.Controls.Find(button, True)(0), Button).PerformClick()
                    Return True
                End Function)
     End Sub
@@ -67,7 +51,7 @@ Public Class BillLineTests
                    Dim main = Connect()
                    main.TimerLogin.Enabled = True
                    Pump(2300)
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    Assert.Equal(Now.Date, b.TxtDays.DateTime)
                    Assert.InRange((Now - Date.Parse(Now.ToString("yyyy-MM-dd ") & b.TxtTimes.Text)).TotalSeconds, 0, 60)
                    Assert.Equal(1, b.ComboTaxtype.SelectedIndex)
@@ -82,7 +66,7 @@ Public Class BillLineTests
         Ui.Run(Sub()
                    ResetDb()
                    Db("UPDATE Docno SET Saledocrun = 41")
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    b.BtnRundoc.PerformClick()
                    Assert.Equal("00042", b.TxtDocno.Text)
                    Assert.Equal(41, CInt(Db("SELECT Saledocrun FROM Docno")))
@@ -95,7 +79,7 @@ Public Class BillLineTests
                    ResetDb()
                    Db("INSERT INTO Arcode VALUES ('C001', 'คุณ', 'สมชาย', 'A1', 'A2', 'T1', 'F1', 'm@x', 'TX1', '00000'), " &
                       "('C002', 'นาย', 'วิชัย ดีมาก', '', '', 'T2', '', '', '', '')")
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    b.TxtArcode.Text = "C001"
                    Raise(b.TxtArcode, "OnLeave", EventArgs.Empty)
                    Assert.Equal({"คุณ", "สมชาย", "A1", "A2", "T1", "F1", "m@x", "TX1", "00000"},
@@ -113,7 +97,7 @@ Public Class BillLineTests
         Ui.Run(Sub()
                    ResetDb()
                    Db("INSERT INTO Stcode VALUES ('P001', 'ปากกา', 12.50, 'ด้าม'), ('P002', 'สมุด', 30, 'เล่ม')")
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    Cell(b, "Stcode", "P001")
                    Assert.Equal({"ปากกา", "ด้าม"}, {b.GridView.GetFocusedRowCellValue("Stdes"), b.GridView.GetFocusedRowCellValue("Usecount")})
                    Assert.Equal({1D, 12.5D, 12.5D}, {"Quan", "Price", "Amount"}.Select(Function(c) CDec(b.GridView.GetFocusedRowCellValue(c))))
@@ -131,7 +115,7 @@ Public Class BillLineTests
     Public Sub S5_LineAmountAndTotals()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    b.ComboTaxtype.SelectedIndex = 0
                    Line(b, 3, 12.5D)
                    Cell(b, "Reduceitemmoney", 5)
@@ -144,7 +128,7 @@ Public Class BillLineTests
     Public Sub S6_LineDiscountByPercentByMoneyAndExit()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    Line(b, 1, 1500)
                    Calculator("10", "BtnReducepercent")
                    CellButton(b, "Reduceitemmoney")
@@ -153,11 +137,14 @@ Public Class BillLineTests
                    CellButton(b, "Reduceitemmoney")
                    Assert.Equal("10|1500", mCalcShown)
                    Assert.Equal({25D, 0D, 1475D}, {"Reduceitemmoney", "Reduceitempercent", "Amount"}.Select(Function(c) CDec(b.GridView.GetFocusedRowCellValue(c))))
+                   Calculator("30", "F2")
+                   CellButton(b, "Reduceitemmoney")
+                   Assert.Equal({30D, 0D, 1470D}, {"Reduceitemmoney", "Reduceitempercent", "Amount"}.Select(Function(c) CDec(b.GridView.GetFocusedRowCellValue(c))))
                    Calculator("99", "BtnExit")
                    CellButton(b, "Reduceitemmoney")
-                   Assert.Equal("25|1500", mCalcShown)
-                   Assert.Equal(1475D, CDec(b.GridView.GetFocusedRowCellValue("Amount")))
-                   Assert.Equal(1475D, b.TxtTotalamount.Value)
+                   Assert.Equal("30|1500", mCalcShown)
+                   Assert.Equal(1470D, CDec(b.GridView.GetFocusedRowCellValue("Amount")))
+                   Assert.Equal(1470D, b.TxtTotalamount.Value)
                    Assert.Empty(Messages)
                End Sub)
     End Sub
@@ -166,7 +153,7 @@ Public Class BillLineTests
     Public Sub S7_BillDiscountByPercentAndByMoney()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    b.ComboTaxtype.SelectedIndex = 2
                    Line(b, 1, 2500)
                    b.TxtTotalreducepercent.Value = 10
@@ -182,7 +169,7 @@ Public Class BillLineTests
     Public Sub S8_AddAndRemoveLine()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    Line(b, 2, 100)
                    b.GridView.MoveNext()
                    Line(b, 1, 50)
@@ -208,7 +195,7 @@ Public Class BillLineTests
         Ui.Run(Sub()
                    ResetDb()
                    Db("INSERT INTO Arcode (Arcode, Arname) VALUES ('C001', 'สมชาย'); INSERT INTO Stcode VALUES ('-', 'ขีด', 1, '')")
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    b.TxtArcode.Text = "C001"
                    Raise(b.TxtArcode, "OnLeave", EventArgs.Empty)
                    b.TxtArcode.Text = "C999"
@@ -226,7 +213,7 @@ Public Class BillLineTests
     Public Sub CalcTax_ThreeTaxTypes()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim b = Bill()
+                   Dim b = OpenTile(Of Frm_sale)("TileItemBill")
                    Dim totals = Function() {b.TxtTotalall.Value, b.TxtTotaltax.Value, b.TxtTotaltrade.Value}
                    b.TxtTaxrate.Value = 7
                    b.ComboTaxtype.SelectedIndex = 0
