@@ -19,16 +19,6 @@ Public Class BillSaveTests
         "('X002', 1, 'P002', 'สมุด', 'เล่ม', 1, 50, 50); " &
         "INSERT INTO Stcode VALUES ('P001', 'ปากกา', 10.5, 'ด้าม'), ('P003', 'ยางลบ', 5, 'ก้อน')"
 
-    Private Function OpenBill() As Frm_sale
-        DirectCast(Connect().TileControl.Controls("TileItemBill"), Button).PerformClick()
-        Return OpenForm(Of Frm_sale)()
-    End Function
-
-    Private Sub LeaveWith(box As TextBox, text As String)
-        box.Text = text
-        Raise(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
     ''' <summary>Types a product code into the Stcode cell of row, as the user does.</summary>
     Private Sub TypeCode(frm As Frm_sale, row As Integer, code As String)
         frm.GridView.FocusedRowHandle = row
@@ -51,7 +41,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    Key(frm, Keys.F2)
                    frm.TxtDocno.Text = "B100"
@@ -78,7 +68,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills & "; UPDATE Docno SET Saledocrun = 41")
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    frm.BtnRundoc.PerformClick()
                    Assert.Equal("00042", frm.TxtDocno.Text)
@@ -94,7 +84,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    LeaveWith(frm.TxtDocno, "B001")
                    Assert.EndsWith("[Edit]", frm.Text)
                    Assert.Equal({"สมชาย", "02-111"}, {frm.TxtArname.Text, frm.TxtArtel.Text})
@@ -129,7 +119,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    LeaveWith(frm.TxtDocno, "B001")
                    TypeCode(frm, 1, "P003")
@@ -147,7 +137,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    LeaveWith(frm.TxtDocno, "B001")
                    Key(frm, Keys.F3)
@@ -165,7 +155,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    LeaveWith(frm.TxtDocno, "B001")
                    Key(frm, Keys.F5)
                    Dim shown = Report()
@@ -201,7 +191,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    LeaveWith(frm.TxtDocno, "B001")
                    Key(frm, Keys.F12)
                    Assert.EndsWith("[Add]", frm.Text)
@@ -225,7 +215,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills & "; UPDATE Docno SET Saledocrun = 41")
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    frm.BtnRundoc.PerformClick()
                    Key(frm, Keys.F4)
@@ -251,7 +241,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills & "; UPDATE Docno SET Saledocrun = 41")
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    Dim answer = DialogResult.No
                    OnOpen(Function(f)
                               If Not IsMessageBox(f) Then Return False
@@ -280,7 +270,7 @@ Public Class BillSaveTests
         Ui.Run(Sub()
                    ResetDb()
                    Db(Bills)
-                   Dim frm = OpenBill()
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    AnswerMessages(DialogResult.Yes)
                    LeaveWith(frm.TxtDocno, "X002")
                    frm.ComboSaletype.SelectedIndex = 1

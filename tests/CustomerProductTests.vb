@@ -15,23 +15,6 @@ Public Class CustomerProductTests
         Return OpenTile(Of Frm_stcode)("TileItem1")
     End Function
 
-    ''' <summary>Types code into box and leaves it.</summary>
-    Private Sub LeaveWith(box As TextBox, code As String)
-        box.Text = code
-        Raise(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
-    ''' <summary>In the search dialog of type T: searches for text by name, double-clicks the first row.</summary>
-    Private Sub PickInSearch(Of T As Form)(text As String)
-        OnOpen(Function(f)
-                   If Not TypeOf f Is T Then Return False
-                   f.Controls.Find("TxtSeek", True)(0).Text = text
-                   DirectCast(f.Controls.Find("BtnSeek", True)(0), Button).PerformClick()
-                   Raise(f.Controls.Find("GridControl", True)(0).Controls(0), "OnDoubleClick", EventArgs.Empty)
-                   Return True
-               End Function)
-    End Sub
-
     ''' <summary>The text of the open report window whose title starts with title.</summary>
     Private Function ReportWindow(title As String) As String
         Pump(100)

@@ -136,6 +136,23 @@ Public Module Ui
         Return OpenForm(Of T)()
     End Function
 
+    ''' <summary>Types text into box and leaves it.</summary>
+    Public Sub LeaveWith(box As TextBox, text As String)
+        box.Text = text
+        Raise(box, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>In the search dialog of type T that opens next: searches for text, double-clicks the first row.</summary>
+    Public Sub PickInSearch(Of T As Form)(text As String)
+        OnOpen(Function(f)
+                   If Not TypeOf f Is T Then Return False
+                   f.Controls.Find("TxtSeek", True)(0).Text = text
+                   DirectCast(f.Controls.Find("BtnSeek", True)(0), Button).PerformClick()
+                   Raise(f.Controls.Find("GridControl", True)(0).Controls(0), "OnDoubleClick", EventArgs.Empty)
+                   Return True
+               End Function)
+    End Sub
+
     ''' <summary>The open form of type T, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
