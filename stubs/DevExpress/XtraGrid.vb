@@ -228,7 +228,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' </summary>
         Public Event CellValueChanged(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
         ''' <summary>
-        ''' Raised on a double-click in the grid; a double-clicked row is focused first.
+        ''' Raised on a double-click on a row, with that row focused.
         ''' </summary>
         Public Event DoubleClick As EventHandler
         Public Event KeyDown As KeyEventHandler
@@ -238,6 +238,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Const ButtonWidth As Integer = 18
 
         Private WithEvents mGrid As DataGridView
+        Private mEditor As Control
         Private mTable As DataTable
         Private mFocused As Integer = -1
         ' True while the view itself changes rows, values or focus, so the DataGridView's own
@@ -357,6 +358,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             mGrid.AllowUserToAddRows = False
             mGrid.AllowUserToDeleteRows = False
             mGrid.MultiSelect = False
+            ' Typing opens a cell's editor; F2 is left to the forms (Frm_sale saves with it).
+            mGrid.EditMode = DataGridViewEditMode.EditOnKeystroke
             mGrid.RowHeadersVisible = OptionsView.ShowIndicator
             Dim shown As List(Of GridColumn) = Columns.FindAll(Function(c) c.Visible)
             shown.Sort(Function(a, b) a.VisibleIndex.CompareTo(b.VisibleIndex))
@@ -436,14 +439,47 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(column, GetFocusedRowCellValue(column.FieldName)))
         End Sub
 
-        Private Sub mGrid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles mGrid.DoubleClick
-            Dim hit As DataGridView.HitTestInfo = mGrid.HitTest(mGrid.PointToClient(Control.MousePosition).X, mGrid.PointToClient(Control.MousePosition).Y)
-            If hit.RowIndex >= 0 Then mFocused = hit.RowIndex
+        Private Sub mGrid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles mGrid.CellDoubleClick
+            If e.RowIndex < 0 Then Exit Sub
+            mFocused = e.RowIndex
             RaiseEvent DoubleClick(Me, EventArgs.Empty)
         End Sub
 
         Private Sub mGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles mGrid.KeyDown
+            ' A key that opened the cell's editor has already reached the view through the editor.
+            If Not mGrid.IsCurrentCellInEditMode Then RaiseEvent KeyDown(Me, e)
+        End Sub
+
+        Private Sub mGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles mGrid.EditingControlShowing
+            If mEditor IsNot Nothing Then RemoveHandler mEditor.KeyDown, AddressOf Editor_KeyDown
+            mEditor = e.Control
+            AddHandler mEditor.KeyDown, AddressOf Editor_KeyDown
+        End Sub
+
+        ''' <summary>
+        ''' Keys typed into a cell's editor are the view's keys too. Escape drops the edit, Enter ends
+        ''' it, and Tab (Shift+Tab) also moves to the next (previous) cell: Mono hands these keys to
+        ''' the editor rather than to the DataGridView.
+        ''' </summary>
+        Private Sub Editor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             RaiseEvent KeyDown(Me, e)
+            If e.KeyCode <> Keys.Escape AndAlso e.KeyCode <> Keys.Enter AndAlso e.KeyCode <> Keys.Tab Then Exit Sub
+            e.Handled = True
+            If e.KeyCode = Keys.Escape Then mGrid.CancelEdit()
+            mGrid.EndEdit()
+            ' The editor that had the focus is gone; the grid takes it back.
+            mGrid.Focus()
+            If e.KeyCode <> Keys.Tab OrElse mGrid.CurrentCell Is Nothing Then Exit Sub
+            Dim rowIndex As Integer = mGrid.CurrentCell.RowIndex
+            Dim columnIndex As Integer = mGrid.CurrentCell.ColumnIndex + If(e.Shift, -1, 1)
+            If columnIndex >= mGrid.Columns.Count AndAlso rowIndex < mGrid.Rows.Count - 1 Then
+                columnIndex = 0
+                rowIndex += 1
+            ElseIf columnIndex < 0 AndAlso rowIndex > 0 Then
+                columnIndex = mGrid.Columns.Count - 1
+                rowIndex -= 1
+            End If
+            If columnIndex >= 0 AndAlso columnIndex < mGrid.Columns.Count Then mGrid.CurrentCell = mGrid.Rows(rowIndex).Cells(columnIndex)
         End Sub
 
         Private Sub mGrid_CellPainting(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs) Handles mGrid.CellPainting
