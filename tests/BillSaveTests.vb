@@ -102,7 +102,7 @@ Public Class BillSaveTests
                                   d.TxtSeek.Text = search.Substring(1)
                               End If
                               d.BtnSeek.PerformClick()
-                              Raise(d.GridControl.Controls(0), "OnDoubleClick", EventArgs.Empty)
+                              DoubleClickFirstRow(d.GridControl)
                               Return True
                           End Function)
                    Do While searches.Count > 0

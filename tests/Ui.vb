@@ -11,6 +11,7 @@ Public Module Ui
 
     Private ReadOnly mWork As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private mThread As Thread
+    Private mStuck As Boolean
     Private ReadOnly mHandlers As New List(Of Func(Of Form, Boolean))
     Private mTimer As System.Windows.Forms.Timer
     Public ReadOnly Messages As New List(Of String)
@@ -51,7 +52,11 @@ Public Module Ui
                               done.Set()
                           End Try
                       End Sub)
-            done.Wait()
+            ' A dialog nobody answers would hold the UI thread: the test fails, and so do the rest.
+            If mStuck OrElse Not done.Wait(TimeSpan.FromMinutes(2)) Then
+                mStuck = True
+                Throw New TimeoutException("The UI thread did not finish the test.")
+            End If
         End Using
         If failure IsNot Nothing Then
             System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
@@ -148,9 +153,14 @@ Public Module Ui
                    If Not TypeOf f Is T Then Return False
                    f.Controls.Find("TxtSeek", True)(0).Text = text
                    DirectCast(f.Controls.Find("BtnSeek", True)(0), Button).PerformClick()
-                   Raise(f.Controls.Find("GridControl", True)(0).Controls(0), "OnDoubleClick", EventArgs.Empty)
+                   DoubleClickFirstRow(f.Controls.Find("GridControl", True)(0))
                    Return True
                End Function)
+    End Sub
+
+    ''' <summary>Double-clicks the first row of grid, as the user does.</summary>
+    Public Sub DoubleClickFirstRow(grid As Control)
+        Raise(grid.Controls(0), "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
     End Sub
 
     ''' <summary>The open form of type T, or Nothing.</summary>
