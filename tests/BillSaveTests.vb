@@ -29,13 +29,6 @@ Public Class BillSaveTests
         Return Db("SELECT GROUP_CONCAT(CONCAT(Item, ':', Stcode, 'x', Quan) ORDER BY Item) FROM Saledetail WHERE Docno = '" & docno & "'")
     End Function
 
-    ''' <summary>The report window opened last: its title and its text.</summary>
-    Private Function Report() As String
-        Pump(100)
-        Dim f = Application.OpenForms.Cast(Of Form)().Last()
-        Return f.Text & vbLf & f.Controls(0).Text
-    End Function
-
     <Fact>
     Public Sub S9_SaveNewBillChecksThenWritesHeaderAndFilledLines()
         Ui.Run(Sub()
@@ -158,7 +151,7 @@ Public Class BillSaveTests
                    Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
                    LeaveWith(frm.TxtDocno, "B001")
                    Key(frm, Keys.F5)
-                   Dim shown = Report()
+                   Dim shown = ReportWindow("Preview: ")
                    Assert.StartsWith("Preview: Rep_saletaxbillreceipttax", shown)
                    Assert.Contains("Companyname = " & myCompanyName, shown)
                    Assert.Contains("Thaibaht = หนึ่งร้อยยี่สิบเอ็ดบาทถ้วน", shown)
@@ -167,14 +160,14 @@ Public Class BillSaveTests
                    For i = 1 To 4
                        frm.ComboPrinttaxtype.SelectedIndex = i
                        frm.ToolStripPrint.PerformClick()
-                       Assert.StartsWith("Preview: " & layouts(i - 1) & vbLf, Report())
+                       Assert.StartsWith("Preview: " & layouts(i - 1) & vbLf, ReportWindow("Preview: "))
                    Next
                    frm.ComboTaxtype.SelectedIndex = 2
                    Key(frm, Keys.F5)
-                   Assert.StartsWith("Preview: Rep_saletempbill" & vbLf, Report())
+                   Assert.StartsWith("Preview: Rep_saletempbill" & vbLf, ReportWindow("Preview: "))
                    frm.ComboPrinttemptype.SelectedIndex = 1
                    Key(frm, Keys.F6)
-                   Assert.StartsWith("Design: Rep_saletempbillsend" & vbLf, Report())
+                   Assert.StartsWith("Design: Rep_saletempbillsend" & vbLf, ReportWindow("Design: "))
                    Dim file = IO.Path.Combine(Application.StartupPath, "Reports", "Rep_saletempbillsend.mrt")
                    IO.File.Move(file, file & ".off")
                    Try

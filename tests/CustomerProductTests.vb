@@ -15,13 +15,6 @@ Public Class CustomerProductTests
         Return OpenTile(Of Frm_stcode)("TileItem1")
     End Function
 
-    ''' <summary>The text of the open report window whose title starts with title.</summary>
-    Private Function ReportWindow(title As String) As String
-        Pump(100)
-        Dim f = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Text.StartsWith(title))
-        Return f.Controls(0).Text
-    End Function
-
     <Fact>
     Public Sub A1_AddCustomerChecksCodeAndDuplicate()
         Ui.Run(Sub()

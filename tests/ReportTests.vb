@@ -23,15 +23,7 @@ Public Class ReportTests
     Private Function Preview(f As Frm_repsale, first As Date, last As Date) As String
         f.TxtBeginday.DateTime = first : f.TxtEndday.DateTime = last
         f.ToolStripPrint.PerformClick()
-        Return Window("Preview: ")
-    End Function
-
-    Private Function Window(title As String) As String
-        Dim w = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text.StartsWith(title))
-        If w Is Nothing Then Return Nothing
-        Dim text = w.Text & vbCrLf & w.Controls(0).Text
-        w.Close()
-        Return text
+        Return ReportWindow("Preview: ")
     End Function
 
     <Fact>
@@ -44,7 +36,7 @@ Public Class ReportTests
                    Assert.Null(Preview(f, May1, May1))
                    Assert.Equal({NotFound}, Messages)
                    f.ToolStripDesign.PerformClick()
-                   Assert.Contains("[Salehead] 0 rows", Window("Design: Rep_salebyday"))
+                   Assert.Contains("[Salehead] 0 rows", ReportWindow("Design: Rep_salebyday"))
                End Sub)
     End Sub
 
@@ -129,9 +121,9 @@ Public Class ReportTests
                    Assert.False(f.ToolStripPrint.Enabled)
                    f.TxtBeginday.DateTime = March1 : f.TxtEndday.DateTime = March31
                    Key(f, Keys.F5)
-                   Assert.Null(Window("Preview: "))
+                   Assert.Null(ReportWindow("Preview: "))
                    Key(f, Keys.F6)
-                   Assert.Contains("[Salehead] 2 rows", Window("Design: Rep_salebyday"))
+                   Assert.Contains("[Salehead] 2 rows", ReportWindow("Design: Rep_salebyday"))
                End Sub)
     End Sub
 

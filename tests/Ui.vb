@@ -163,6 +163,19 @@ Public Module Ui
         Raise(grid.Controls(0), "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
     End Sub
 
+    ''' <summary>
+    ''' The report stand-in's open window whose title starts with title: its title and its text, and
+    ''' the window is closed; Nothing when none is open.
+    ''' </summary>
+    Public Function ReportWindow(title As String) As String
+        Pump(100)
+        Dim w = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text.StartsWith(title))
+        If w Is Nothing Then Return Nothing
+        Dim text = w.Text & vbLf & w.Controls(0).Text
+        w.Close()
+        Return text
+    End Function
+
     ''' <summary>The open form of type T, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
