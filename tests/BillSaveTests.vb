@@ -125,6 +125,39 @@ Public Class BillSaveTests
                End Sub)
     End Sub
 
+    ''' <summary>Clicks the cell of row and field in the bill's grid and types text into it.</summary>
+    Private Sub TypeInCell(frm As Frm_sale, row As Integer, field As String, text As String)
+        Dim grid = DirectCast(frm.GridControl.Controls(0), DataGridView)
+        grid.Focus()
+        grid.CurrentCell = grid(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = field).Index, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+    End Sub
+
+    ''' <summary>
+    ''' Tab and Enter end a cell's edit in an opened bill and move on in the grid; the bill is not
+    ''' loaded again under the grid meanwhile, and its changes save.
+    ''' </summary>
+    <Fact>
+    Public Sub S11_TabAndEnterEndTheEditOfAnOpenedBillsCell()
+        Ui.Run(Sub()
+                   ResetDb()
+                   Db(Bills)
+                   Dim frm = OpenTile(Of Frm_sale)("TileItemBill")
+                   AnswerMessages(DialogResult.Yes)
+                   LeaveWith(frm.TxtDocno, "B001")
+                   Dim grid = DirectCast(frm.GridControl.Controls(0), DataGridView)
+                   TypeInCell(frm, 0, "Quan", "6")
+                   Press(grid.EditingControl, Keys.Tab)
+                   Assert.Equal("Price", grid.Columns(grid.CurrentCell.ColumnIndex).DataPropertyName)
+                   TypeInCell(frm, 1, "Price", "12")
+                   Press(grid.EditingControl, Keys.Enter)
+                   Assert.Equal(75D, frm.TxtTotalamount.Value)
+                   Key(frm, Keys.F2)
+                   Assert.Equal("6.00x10.50=63.00,1.00x12.00=12.00", Db("SELECT GROUP_CONCAT(CONCAT(Quan, 'x', Price, '=', Amount) ORDER BY Item) FROM Saledetail WHERE Docno = 'B001'"))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub S12_DeleteRemovesHeaderAndLinesAndUnknownIsNotFound()
         Ui.Run(Sub()

@@ -130,6 +130,15 @@ Public Module Ui
         Raise(control, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>
+    ''' Presses key on control through the key preprocessing that the program's message loop gives
+    ''' each key first (ProcessCmdKey, ProcessDialogKey: where a grid's editor hands on Tab and Enter).
+    ''' </summary>
+    Public Sub Press(control As Control, k As Keys)
+        control.PreProcessControlMessage(Message.Create(control.Handle, &H100, New IntPtr(k), IntPtr.Zero))
+        Pump(100)
+    End Sub
+
     ''' <summary>Clicks the main window's tile of the item named name, as the user does.</summary>
     Public Sub Tile(main As Frm_freebill, name As String)
         CType(main.TileControl.Controls(name), Button).PerformClick()

@@ -452,8 +452,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub mGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles mGrid.EditingControlShowing
             If mEditor IsNot Nothing Then RemoveHandler mEditor.KeyDown, AddressOf Editor_KeyDown
+            If mEditor IsNot Nothing Then RemoveHandler mEditor.PreviewKeyDown, AddressOf Editor_PreviewKeyDown
             mEditor = e.Control
             AddHandler mEditor.KeyDown, AddressOf Editor_KeyDown
+            AddHandler mEditor.PreviewKeyDown, AddressOf Editor_PreviewKeyDown
+        End Sub
+
+        ''' <summary>
+        ''' Tab and Enter end the edit in the DataGridView's own key handling, which removes the
+        ''' editor; Mono then moves a focus the editor still holds out of the grid, to the form's first
+        ''' box, and back. The grid takes the focus first, so it stays in the grid.
+        ''' </summary>
+        Private Sub Editor_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs)
+            If e.KeyCode = Keys.Tab OrElse e.KeyCode = Keys.Enter Then mGrid.Focus()
         End Sub
 
         ''' <summary>
