@@ -114,9 +114,12 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub R6_PermissionRowWithCanprintNStopsPrintOnly()
+    Public Sub R6_PermissionRowWithCanopenNClosesAndCanprintNStopsPrintOnly()
         Ui.Run(Sub()
                    Connect()
+                   OpenReports("INSERT INTO Permission (Usercode, Formname, Canopen) VALUES ('" & myUserCode & "', 'Frm_repsale', 'N')")
+                   Pump(100)
+                   Assert.Null(OpenForm(Of Frm_repsale)())
                    Dim f = OpenReports("INSERT INTO Permission (Usercode, Formname, Canprint) VALUES ('" & myUserCode & "', 'Frm_repsale', 'N')")
                    Assert.False(f.ToolStripPrint.Enabled)
                    f.TxtBeginday.DateTime = March1 : f.TxtEndday.DateTime = March31
