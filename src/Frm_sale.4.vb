@@ -307,6 +307,7 @@ Partial Public Class Frm_sale
 
             ' The commit comes only after the header and all detail rows are inserted.
             myTr.Commit()
+            mChkrundoc = "N"
             myConn.Close()
 
             GridView.MoveFirst()
@@ -324,8 +325,8 @@ Partial Public Class Frm_sale
             End Try
 
         Finally
-            ' This runs on every exit, including the duplicate return and errors.
-            mChkrundoc = "N"
+            ' This runs on every exit, including the duplicate return and errors. A run number
+            ' stays pending until a save commits, so a retry takes the counter again.
             myConn.Close()
 
         End Try

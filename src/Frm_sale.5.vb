@@ -180,12 +180,12 @@ Partial Public Class Frm_sale
                     SqlCmd = SqlCmd & SqlParam(Convert.ToString(GridView.GetFocusedRowCellValue("Stcode"))) & ","
                     SqlCmd = SqlCmd & SqlParam(Convert.ToString(GridView.GetFocusedRowCellValue("Stdes"))) & ","
                     SqlCmd = SqlCmd & SqlParam(Convert.ToString(GridView.GetFocusedRowCellValue("Usecount"))) & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Quan") & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Price") & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Sumprice") & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Reduceitempercent") & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Reduceitemmoney") & ","
-                    SqlCmd = SqlCmd & "" & GridView.GetFocusedRowCellValue("Amount") & ")"
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Quan")) & ","
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Price")) & ","
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Sumprice")) & ","
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Reduceitempercent")) & ","
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Reduceitemmoney")) & ","
+                    SqlCmd = SqlCmd & "" & SqlParam(GridView.GetFocusedRowCellValue("Amount")) & ")"
 
                     With myCmd
                         .CommandType = CommandType.Text

@@ -116,6 +116,7 @@ Public Class BillSaveTests
                    AnswerMessages(DialogResult.Yes)
                    LeaveWith(frm.TxtDocno, "B001")
                    TypeCode(frm, 1, "P003")
+                   frm.GridView.SetFocusedRowCellValue(frm.GridView.Columns("Reduceitempercent"), Nothing)
                    frm.TxtArname.Text = "สมหญิง"
                    Key(frm, Keys.F2)
                    Assert.Equal({"ต้องการแก้ไขข้อมูลนี้หรือไม่ ? "}, Messages)
@@ -261,7 +262,10 @@ Public Class BillSaveTests
                End Sub)
     End Sub
 
-    ''' <summary>A refused save writes nothing; a line the table refuses rolls back the header and the counter.</summary>
+    ''' <summary>
+    ''' A refused save writes nothing; a line the table refuses rolls back the header and the counter,
+    ''' and the save that follows takes the run number again.
+    ''' </summary>
     <Fact>
     Public Sub RefusedOrFailedSaveWritesNothing()
         Ui.Run(Sub()
@@ -284,6 +288,11 @@ Public Class BillSaveTests
                    Assert.Equal({AddMsg, AddMsg}, Messages.Take(2))
                    Assert.StartsWith("ไม่สามารถจัดการข้อมูล เนื่องจาก ", Messages.Last())
                    Assert.Equal("2|41", Db("SELECT CONCAT((SELECT COUNT(*) FROM Salehead), '|', Saledocrun) FROM Docno"))
+                   frm.GridView.FocusedRowHandle = 0
+                   frm.GridView.SetFocusedRowCellValue(frm.GridView.Columns("Stdes"), "ปากกา")
+                   Key(frm, Keys.F2)
+                   Assert.Equal("1:P001x1.00", Lines("00042"))
+                   Assert.Equal(42, Db("SELECT Saledocrun FROM Docno"))
                End Sub)
     End Sub
 
