@@ -638,22 +638,25 @@ Public Class Frm_arcode
                 myReader.Read()
                 Dim mCheckData As String = ""
                 ' A match switches the form to Edit mode, so the next save updates this code
-                ' instead of inserting it.
+                ' instead of inserting it; a new code switches it back to Add.
                 If myReader.HasRows Then
                     Me.Text = SetMode(Me.mFormtext, "Edit")
                     Me.TxtArcode.Text = myReader.Item("Arcode")
-                    Me.TxtArtitle.Text = myReader.Item("Artitle")
-                    Me.TxtArname.Text = myReader.Item("Arname")
-                    Me.TxtAraddr1.Text = myReader.Item("Araddr1")
-                    Me.TxtAraddr2.Text = myReader.Item("Araddr2")
-                    Me.TxtArtel.Text = myReader.Item("Artel")
-                    Me.TxtArfax.Text = myReader.Item("Arfax")
-                    Me.TxtArmail.Text = myReader.Item("Armail")
-                    Me.TxtArtaxid.Text = myReader.Item("Artaxid")
-                    Me.TxtArbranchcode.Text = myReader.Item("Arbranchcode")
+                    Me.TxtArtitle.Text = myReader.Item("Artitle") & ""
+                    Me.TxtArname.Text = myReader.Item("Arname") & ""
+                    Me.TxtAraddr1.Text = myReader.Item("Araddr1") & ""
+                    Me.TxtAraddr2.Text = myReader.Item("Araddr2") & ""
+                    Me.TxtArtel.Text = myReader.Item("Artel") & ""
+                    Me.TxtArfax.Text = myReader.Item("Arfax") & ""
+                    Me.TxtArmail.Text = myReader.Item("Armail") & ""
+                    Me.TxtArtaxid.Text = myReader.Item("Artaxid") & ""
+                    Me.TxtArbranchcode.Text = myReader.Item("Arbranchcode") & ""
+                Else
+                    Me.Text = SetMode(Me.mFormtext, "Add")
                 End If
                 myReader.Close()
             End With
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(Me.mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)

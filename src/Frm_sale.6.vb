@@ -217,17 +217,18 @@ Partial Public Class Frm_sale
             Temp = ""
             If myDr.HasRows = True Then
                 TxtArcode.Text = myDr.Item("Arcode")
-                TxtArtitle.Text = myDr.Item("Artitle")
-                TxtArname.Text = myDr.Item("Arname")
-                TxtAraddr1.Text = myDr.Item("Araddr1")
-                TxtAraddr2.Text = myDr.Item("Araddr2")
-                TxtArtel.Text = myDr.Item("Artel")
-                TxtArfax.Text = myDr.Item("Arfax")
-                TxtAremail.Text = myDr.Item("Armail")
-                TxtArtaxid.Text = myDr.Item("Artaxid")
-                TxtArbranchcode.Text = myDr.Item("Arbranchcode")
+                TxtArtitle.Text = myDr.Item("Artitle") & ""
+                TxtArname.Text = myDr.Item("Arname") & ""
+                TxtAraddr1.Text = myDr.Item("Araddr1") & ""
+                TxtAraddr2.Text = myDr.Item("Araddr2") & ""
+                TxtArtel.Text = myDr.Item("Artel") & ""
+                TxtArfax.Text = myDr.Item("Arfax") & ""
+                TxtAremail.Text = myDr.Item("Armail") & ""
+                TxtArtaxid.Text = myDr.Item("Artaxid") & ""
+                TxtArbranchcode.Text = myDr.Item("Arbranchcode") & ""
             End If
             myDr.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()

@@ -101,8 +101,8 @@ Public Class Frm_stcode
             Exit Sub
         End If
         ' The save mode is read back from the form title, which SetMode writes. ShowStcode
-        ' switches it to Edit only when the code exists, and every save or delete resets it to
-        ' Add.
+        ' switches it to Edit when the code exists and to Add when it does not, and every save or
+        ' delete resets it to Add.
         If ChkMode(Me.Text) = "A" Then
             Call AddData()
         Else
@@ -590,16 +590,19 @@ Public Class Frm_stcode
             drStcode.Read()
             Mysubstr = ""
             subsubstr = ""
-            ' Edit mode is set only when a row exists. A null column fails the implicit string or
-            ' number conversion and is reported by the Catch below.
+            ' Edit mode is set when a row exists, Add when none does. A null column fails the
+            ' implicit string or number conversion and is reported by the Catch below.
             If drStcode.HasRows = True Then
                 Me.Text = SetMode(mFormtext, "Edit")
                 Me.TxtStcode.Text = drStcode("Stcode")
                 Me.TxtStdes.Text = drStcode("Stdes")
                 Me.TxtStstdcost.Value = drStcode("Price")
                 Me.TxtStcount.Text = drStcode("Usecount")
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
             End If
             drStcode.Close()
+            myConn.Close()
         Catch myExcept As Exception
             MessageBox.Show(mErrorMsg & myExcept.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()

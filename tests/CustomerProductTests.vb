@@ -44,6 +44,10 @@ Public Class CustomerProductTests
                    LeaveWith(frm.TxtArcode, "C001")
                    Assert.EndsWith("[Edit]", frm.Text)
                    Assert.Equal("02-1", frm.TxtArtel.Text)
+                   Assert.Equal(ConnectionState.Closed, myConn.State)
+                   LeaveWith(frm.TxtArcode, "C002")
+                   Assert.EndsWith("[Add]", frm.Text)
+                   LeaveWith(frm.TxtArcode, "C001")
                    frm.TxtArname.Text = "สมหญิง"
                    Key(frm, Keys.F2)
                    Assert.Equal("สมหญิง", Db("SELECT Arname FROM Arcode WHERE Arcode = 'C001'"))
@@ -140,6 +144,10 @@ Public Class CustomerProductTests
                    LeaveWith(frm.TxtStcode, "P001")
                    Assert.EndsWith("[Edit]", frm.Text)
                    Assert.Equal(12.5D, frm.TxtStstdcost.Value)
+                   Assert.Equal(ConnectionState.Closed, myConn.State)
+                   LeaveWith(frm.TxtStcode, "P002")
+                   Assert.EndsWith("[Add]", frm.Text)
+                   LeaveWith(frm.TxtStcode, "P001")
                    frm.TxtStstdcost.Text = "15"
                    Key(frm, Keys.F2)
                    Assert.Equal(15D, CDec(Db("SELECT Price FROM Stcode WHERE Stcode = 'P001' AND Usecount = 'ด้าม'")))
