@@ -15,7 +15,7 @@ Partial Public Class Frm_sale
         mFormtext = Me.Text
         Call ClearText()
         For i As Integer = 0 To 100
-            Me.Opacity = i
+            Me.Opacity = i / 100
             For l As Integer = 0 To 1000
                 For k As Integer = 0 To 1000
                 Next

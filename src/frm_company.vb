@@ -8,7 +8,7 @@ Public Class Frm_company
         ShowCompany()
         'Handle FadeIn effect
         For i As Integer = 0 To 100
-            Me.Opacity = i
+            Me.Opacity = i / 100
             For j As Integer = 0 To 1000
                 For k As Integer = 0 To 1000
                 Next
@@ -125,15 +125,14 @@ Public Class Frm_company
     End Sub
 
     Private Sub SaveData()
-        ' The form closes even when the user answers No or the save fails.
-        AddData()
-        Me.Close()
+        ' The form closes only when the save is done; after No or a failure the edits stay.
+        If AddData() Then Me.Close()
     End Sub
 
-    Private Sub AddData()
+    Private Function AddData() As Boolean
         ' Answering No returns before any database work.
         If MessageBox.Show(mAddMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
-            Exit Sub
+            Exit Function
         End If
         '------------Select Database Type------(0-ACCESS,1-SQL Server,2-MySQL)--------
         Select Case myDatabasetype
@@ -234,6 +233,7 @@ Public Class Frm_company
             myCompanyReg = TxtCompanyreg.Text
             mySetTax = Mid(ComboSettax.Text, 1, 1)
             myTaxrate = TxtTaxrate.Value
+            AddData = True
 
             myConn.Close()
         Catch ex As Exception
@@ -249,6 +249,6 @@ Public Class Frm_company
             myConn.Close()
         End Try
 
-    End Sub
+    End Function
 
 End Class

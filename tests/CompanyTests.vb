@@ -35,6 +35,7 @@ Public Class CompanyTests
                    f.ToolStripSave.PerformClick()
                    Assert.Equal("New Co|3|10.00|20", Db("SELECT CONCAT_WS('|', Companyname, Settax, Taxrate, Saledocrun) FROM Company, Docno"))
                    Assert.Equal({"New Co", "3"}, {myCompanyName, mySetTax})
+                   Assert.Null(OpenForm(Of Frm_company)())
                    Assert.Equal(10D, myTaxrate)
                    Dim bill = OpenTile(Of Frm_sale)("TileItemBill")
                    Assert.Equal(2, bill.ComboTaxtype.SelectedIndex)
@@ -42,7 +43,10 @@ Public Class CompanyTests
                End Sub)
     End Sub
 
-    ''' <summary>A Docno value the column refuses rolls the Company update back and leaves the settings.</summary>
+    ''' <summary>
+    ''' A Docno value the column refuses rolls the Company update back and leaves the settings; the
+    ''' screen stays open with the edits.
+    ''' </summary>
     <Fact>
     Public Sub C2_FailedSaveChangesNeither()
         Ui.Run(Sub()
@@ -56,6 +60,7 @@ Public Class CompanyTests
                    Assert.StartsWith("ไม่สามารถจัดการข้อมูล เนื่องจาก ", Messages.Last())
                    Assert.Equal("บริษัท ตัวอย่าง จำกัด|0", Db("SELECT CONCAT_WS('|', Companyname, Saledocrun) FROM Company, Docno"))
                    Assert.Equal(name, myCompanyName)
+                   Assert.Equal("New Co", OpenForm(Of Frm_company)().TxtCompanyname.Text)
                End Sub)
     End Sub
 
