@@ -72,7 +72,7 @@ Public Class Frm_arcode
 
         ' Swallows the Enter character that follows KeyDown, so the focused control does not also
         ' act on it.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             e.Handled = True
         End If
 
@@ -140,13 +140,13 @@ Public Class Frm_arcode
         End If
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -259,13 +259,13 @@ Public Class Frm_arcode
         End If
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -384,13 +384,13 @@ Public Class Frm_arcode
         End If
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -488,11 +488,11 @@ Public Class Frm_arcode
         End If
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
         End Select
         Dim myReport As New Stimulsoft.Report.StiReport
@@ -514,13 +514,13 @@ Public Class Frm_arcode
 
             Dim mSelectCmd As Object = Nothing
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter
                     mSelectCmd = New OleDbCommand(mCommand, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlClient.SqlDataAdapter
                     mSelectCmd = New SqlClient.SqlCommand(mCommand, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
                     mSelectCmd = New MySql.Data.MySqlClient.MySqlCommand(mCommand, myConn)
             End Select
@@ -604,13 +604,13 @@ Public Class Frm_arcode
         End If
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select

@@ -43,6 +43,6 @@ Public Class Frm_calcreduce
     End Sub
     Private Sub Frm_calcreduce_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyDown already turned Enter into Tab; this drops its character.
-        If e.KeyChar = Chr(13) Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Return) Then e.Handled = True
     End Sub
 End Class

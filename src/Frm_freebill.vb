@@ -89,13 +89,13 @@ Public Class Frm_freebill
                 ' Any type other than "0", "1" or "2" leaves myDatabasetype unchanged.
                 If cntLine = 0 Then
                     If myline = "0" Then
-                        myDatabasetype = 0
+                        myDatabasetype = DatabaseType.MicrosoftAccess
                     End If
                     If myline = "1" Then
-                        myDatabasetype = 1
+                        myDatabasetype = DatabaseType.Mssql
                     End If
                     If myline = "2" Then
-                        myDatabasetype = 2
+                        myDatabasetype = DatabaseType.Mysql
                     End If
                 End If
                 If cntLine = 1 Then
@@ -142,11 +142,11 @@ Public Class Frm_freebill
             Exit Sub
         End If
 
-        If myDatabasetype = 0 Then
+        If myDatabasetype = DatabaseType.MicrosoftAccess Then
             myDatanm = Application.StartupPath & "\Data\ZendaVio.mdb"
             myStrConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & myDatanm
         End If
-        If myDatabasetype = 1 Then
+        If myDatabasetype = DatabaseType.Mssql Then
             If myDatawi = "S" Then
                 Dim cno As Integer = 0
                 Dim cni As Integer = 0
@@ -174,7 +174,7 @@ Public Class Frm_freebill
                 myStrConn = myStrConn & "Trusted_Connection=Yes;"
             End If
         End If
-        If myDatabasetype = 2 Then
+        If myDatabasetype = DatabaseType.Mysql Then
             ' The MySQL port is fixed at 3306, whatever the server line holds.
             myStrConn = "Server=" & mySrver & ";Port=3306;Database=" & myDatabs & ";"
             myStrConn = myStrConn & "Uid=" & myDatawn & ";Pwd=" & myDatapw & ";"
@@ -182,11 +182,11 @@ Public Class Frm_freebill
 
         Try
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myConn = New OleDbConnection
-                Case 1
+                Case DatabaseType.Mssql
                     myConn = New SqlConnection
-                Case 2
+                Case DatabaseType.Mysql
                     myConn = New MySql.Data.MySqlClient.MySqlConnection
             End Select
 
@@ -203,13 +203,13 @@ Public Class Frm_freebill
             PictureBoxOff.Visible = False
             PictureBoxOn.Visible = True
 
-            If myDatabasetype = 0 Then
+            If myDatabasetype = DatabaseType.MicrosoftAccess Then
                 LabelStatus.Text = "C : Connect status : Access Database [ " & myDatanm & " ]"
             End If
-            If myDatabasetype = 1 Then
+            If myDatabasetype = DatabaseType.Mssql Then
                 LabelStatus.Text = "C : Connect status : SQL Server [ Server Name : " & mySrver & " ]  [ Database Name : " & myDatabs & " ]"
             End If
-            If myDatabasetype = 2 Then
+            If myDatabasetype = DatabaseType.Mysql Then
                 LabelStatus.Text = "C : Connect status : MySQL [ Server Name : " & mySrver & " ]  [ Database Name : " & myDatabs & " ]"
             End If
 
@@ -232,13 +232,13 @@ Public Class Frm_freebill
         Dim mysql As String
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlConnection
                 myCmd = New SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select

@@ -96,9 +96,9 @@ Public Class Frm_repsale
     ''' </summary>
     Private Sub CleckPermission()
         Select Case myDatabasetype
-            Case 0 : myConn = New OleDbConnection : myCmd = New OleDbCommand
-            Case 1 : myConn = New SqlConnection : myCmd = New SqlCommand
-            Case 2 : myConn = New MySqlConnection : myCmd = New MySqlCommand
+            Case DatabaseType.MicrosoftAccess : myConn = New OleDbConnection : myCmd = New OleDbCommand
+            Case DatabaseType.Mssql : myConn = New SqlConnection : myCmd = New SqlCommand
+            Case DatabaseType.Mysql : myConn = New MySqlConnection : myCmd = New MySqlCommand
         End Select
 
         Dim strSql As String = ""
@@ -111,7 +111,7 @@ Public Class Frm_repsale
                 .Open()
             End With
 
-            If myDatabasetype = 0 Then
+            If myDatabasetype = DatabaseType.MicrosoftAccess Then
                 ' OleDb binds "?" markers by position, not name, so the Usercode parameter must be
                 ' added before Formname. The other providers match on the @ names.
                 strSql = ("Select * From Permission Where Usercode=? ")
@@ -209,7 +209,7 @@ Public Class Frm_repsale
     Private Sub Frm_repsale_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter has already been turned into Tab in KeyDown. Marking the character handled keeps
         ' it from reaching the control.
-        If e.KeyChar = Chr(13) Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Return) Then e.Handled = True
     End Sub
 
     Private Sub ToolStripPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripPrint.Click
@@ -237,9 +237,9 @@ Public Class Frm_repsale
         End If
 
         Select Case myDatabasetype
-            Case 0 : myConn = New OleDbConnection
-            Case 1 : myConn = New SqlConnection
-            Case 2 : myConn = New MySqlConnection
+            Case DatabaseType.MicrosoftAccess : myConn = New OleDbConnection
+            Case DatabaseType.Mssql : myConn = New SqlConnection
+            Case DatabaseType.Mysql : myConn = New MySqlConnection
         End Select
 
         ' One report object serves all four branches. Since only one radio button is checked at a
@@ -264,14 +264,14 @@ Public Class Frm_repsale
                 strSql = strSql & " Where Days Between " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & " "
 
                 Select Case myDatabasetype
-                    Case 0
+                    Case DatabaseType.MicrosoftAccess
                         myAdapter = New OleDbDataAdapter
                         myAdapter.SelectCommand = New OleDbCommand(strSql, myConn)
 
-                    Case 1
+                    Case DatabaseType.Mssql
                         myAdapter = New SqlDataAdapter
                         myAdapter.SelectCommand = New SqlCommand(strSql, myConn)
-                    Case 2
+                    Case DatabaseType.Mysql
                         myAdapter = New MySqlDataAdapter
                         myAdapter.SelectCommand = New MySqlCommand(strSql, myConn)
                 End Select
@@ -326,14 +326,14 @@ Public Class Frm_repsale
                 strSql = strSql & " Order by Days "
 
                 Select Case myDatabasetype
-                    Case 0
+                    Case DatabaseType.MicrosoftAccess
                         myAdapter = New OleDbDataAdapter
                         myAdapter.SelectCommand = New OleDbCommand(strSql, myConn)
 
-                    Case 1
+                    Case DatabaseType.Mssql
                         myAdapter = New SqlDataAdapter
                         myAdapter.SelectCommand = New SqlCommand(strSql, myConn)
-                    Case 2
+                    Case DatabaseType.Mysql
                         myAdapter = New MySqlDataAdapter
                         myAdapter.SelectCommand = New MySqlCommand(strSql, myConn)
                 End Select
@@ -381,14 +381,14 @@ Public Class Frm_repsale
                 strSql = strSql & " Order by Days "
 
                 Select Case myDatabasetype
-                    Case 0
+                    Case DatabaseType.MicrosoftAccess
                         myAdapter = New OleDbDataAdapter
                         myAdapter.SelectCommand = New OleDbCommand(strSql, myConn)
 
-                    Case 1
+                    Case DatabaseType.Mssql
                         myAdapter = New SqlDataAdapter
                         myAdapter.SelectCommand = New SqlCommand(strSql, myConn)
-                    Case 2
+                    Case DatabaseType.Mysql
                         myAdapter = New MySqlDataAdapter
                         myAdapter.SelectCommand = New MySqlCommand(strSql, myConn)
                 End Select
@@ -434,14 +434,14 @@ Public Class Frm_repsale
                 strSql = strSql & " Order by Days "
 
                 Select Case myDatabasetype
-                    Case 0
+                    Case DatabaseType.MicrosoftAccess
                         myAdapter = New OleDbDataAdapter
                         myAdapter.SelectCommand = New OleDbCommand(strSql, myConn)
 
-                    Case 1
+                    Case DatabaseType.Mssql
                         myAdapter = New SqlDataAdapter
                         myAdapter.SelectCommand = New SqlCommand(strSql, myConn)
-                    Case 2
+                    Case DatabaseType.Mysql
                         myAdapter = New MySqlDataAdapter
                         myAdapter.SelectCommand = New MySqlCommand(strSql, myConn)
                 End Select

@@ -17,7 +17,7 @@ Partial Public Class Frm_sale
         p.ParameterName = name
         p.Value = If(value Is Nothing, CObj(DBNull.Value), value)
         myCmd.Parameters.Add(p)
-        If myDatabasetype = 0 Then Return "?"
+        If myDatabasetype = DatabaseType.MicrosoftAccess Then Return "?"
         Return name
     End Function
 
@@ -79,13 +79,13 @@ Partial Public Class Frm_sale
         Select Case myDatabasetype
             ' Type 0 uses OleDb, 1 SQL Server and 2 MySQL. This must agree with SqlParam, which
             ' picks "?" markers only for 0.
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlConnection
                 myCmd = New SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select

@@ -24,7 +24,7 @@ Partial Public Class Frm_sale
         Param.Value = Value
         ' OleDb binds "?" placeholders by position, so the order of SqlParam calls must match
         ' their order in the SQL text.
-        If myDatabasetype = 0 Then
+        If myDatabasetype = DatabaseType.MicrosoftAccess Then
             myCmd.Parameters.Add(Param)
             Return "?"
         End If
@@ -88,13 +88,13 @@ Partial Public Class Frm_sale
         ' A new connection and command are created on each save, and SqlParam depends on myCmd
         ' being set here first.
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand
         End Select
@@ -248,13 +248,13 @@ Partial Public Class Frm_sale
         Dim SqlDr2 As MySqlDataReader
 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand
         End Select

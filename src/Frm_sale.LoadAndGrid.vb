@@ -114,11 +114,11 @@ Partial Public Class Frm_sale
     Private Sub SetTemp()
         mChkLoop = False
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlConnection
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlConnection
         End Select
 
@@ -141,13 +141,13 @@ Partial Public Class Frm_sale
 
 
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter
                     myAdapter.SelectCommand = New OleDbCommand(strSQL, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlDataAdapter
                     myAdapter.SelectCommand = New SqlCommand(strSQL, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySqlDataAdapter
                     myAdapter.SelectCommand = New MySqlCommand(strSQL, myConn)
             End Select

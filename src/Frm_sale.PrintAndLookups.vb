@@ -12,9 +12,9 @@ Partial Public Class Frm_sale
     Private Sub PrintData(ByVal mChkprintdata As String)
         'กำหนด Connection String
         Select Case myDatabasetype
-            Case 0 : myConn = New OleDbConnection
-            Case 1 : myConn = New SqlConnection
-            Case 2 : myConn = New MySqlConnection
+            Case DatabaseType.MicrosoftAccess : myConn = New OleDbConnection
+            Case DatabaseType.Mssql : myConn = New SqlConnection
+            Case DatabaseType.Mysql : myConn = New MySqlConnection
         End Select
         Dim myDs As DataSet
         Dim Reportfile As String
@@ -58,9 +58,9 @@ Partial Public Class Frm_sale
             Select Case myDatabasetype
                 ' OLE DB binds parameters by position, so the named @Docno marker is rewritten to
                 ' "?" for Access; the SQL Server and MySQL providers keep the name.
-                Case 0 : myAdapter = New OleDbDataAdapter With {.SelectCommand = New OleDbCommand(strSQL.Replace("@Docno", "?"), CType(myConn, OleDbConnection))}
-                Case 1 : myAdapter = New SqlDataAdapter With {.SelectCommand = New SqlCommand(strSQL, CType(myConn, SqlConnection))}
-                Case 2 : myAdapter = New MySqlDataAdapter With {.SelectCommand = New MySqlCommand(strSQL, CType(myConn, MySqlConnection))}
+                Case DatabaseType.MicrosoftAccess : myAdapter = New OleDbDataAdapter With {.SelectCommand = New OleDbCommand(strSQL.Replace("@Docno", "?"), CType(myConn, OleDbConnection))}
+                Case DatabaseType.Mssql : myAdapter = New SqlDataAdapter With {.SelectCommand = New SqlCommand(strSQL, CType(myConn, SqlConnection))}
+                Case DatabaseType.Mysql : myAdapter = New MySqlDataAdapter With {.SelectCommand = New MySqlCommand(strSQL, CType(myConn, MySqlConnection))}
             End Select
             myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", TxtDocno.Text)
             myDs = New DataSet
@@ -185,13 +185,13 @@ Partial Public Class Frm_sale
         If SeekCode.Length = 0 Then Exit Sub
         'กำหนด 
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlConnection
                 myCmd = New SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand
         End Select
@@ -251,13 +251,13 @@ Partial Public Class Frm_sale
 
         'กำหนด Connection String
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlConnection
                 myCmd = New SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand
         End Select

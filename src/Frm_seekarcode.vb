@@ -21,11 +21,11 @@ Public Class Frm_seekarcode
     End Sub
     Sub SeekData()
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection()
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection()
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection()
         End Select
         Dim strDATA As String = ""
@@ -48,13 +48,13 @@ Public Class Frm_seekarcode
 
             Dim myCmd As Object = Nothing
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter()
                     myCmd = New OleDbCommand(strDATA, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlClient.SqlDataAdapter()
                     myCmd = New SqlClient.SqlCommand(strDATA, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter()
                     myCmd = New MySql.Data.MySqlClient.MySqlCommand(strDATA, myConn)
             End Select
@@ -93,11 +93,11 @@ Public Class Frm_seekarcode
     Private Sub Frm_seekarcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is set, so these keys reach the form before the focused control. Enter and
         ' Down move focus forward, and Up moves it back.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             SendKeys.SendWait("{Tab}")
-        ElseIf e.KeyCode = 40 Then
+        ElseIf e.KeyCode = Keys.Down Then
             SendKeys.SendWait("{Tab}")
-        ElseIf e.KeyCode = 38 Then
+        ElseIf e.KeyCode = Keys.Up Then
             SendKeys.SendWait("+{Tab}")
         End If
         If e.KeyCode = Keys.F4 Then Call ClearText()
@@ -108,7 +108,7 @@ Public Class Frm_seekarcode
 
     Private Sub Frm_seekarcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Swallows the Enter character that KeyDown already turned into a Tab.
-        If (e.KeyChar = Chr(13)) Then
+        If (e.KeyChar = ChrW(Keys.Return)) Then
             e.Handled = True 'การกำหนดให้เป็น True คือการยกเลิกการทำงานของปุ่มที่กด
         End If
 

@@ -28,13 +28,13 @@ Public Class Frm_seeksale
     ''' </summary>
     Private Sub SeekData()
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySqlClient.MySqlConnection
                 myCmd = New MySqlClient.MySqlCommand
         End Select
@@ -47,7 +47,7 @@ Public Class Frm_seeksale
         Dim mMark2 As String = "@Seek2"
         ' OleDb binds "?" placeholders by position and ignores names, so parameters must be added
         ' in the order they appear in the SQL.
-        If myDatabasetype = 0 Then
+        If myDatabasetype = DatabaseType.MicrosoftAccess Then
             mMark1 = "?"
             mMark2 = "?"
         End If
@@ -77,13 +77,13 @@ Public Class Frm_seeksale
             End With
             Dim mSeekCmd As Object = Nothing
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter
                     mSeekCmd = New OleDbCommand(mStr, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlClient.SqlDataAdapter
                     mSeekCmd = New SqlClient.SqlCommand(mStr, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySqlClient.MySqlDataAdapter
                     mSeekCmd = New MySqlClient.MySqlCommand(mStr, myConn)
             End Select

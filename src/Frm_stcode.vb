@@ -71,7 +71,7 @@ Public Class Frm_stcode
     Private Sub Frm_stcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter was already turned into Tab in KeyDown. Marking it handled stops the focused
         ' control from also acting on it.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             e.Handled = True
         End If
     End Sub
@@ -133,13 +133,13 @@ Public Class Frm_stcode
             Exit Sub
         End If
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -252,13 +252,13 @@ Public Class Frm_stcode
             Exit Sub
         End If
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -356,13 +356,13 @@ Public Class Frm_stcode
             Exit Sub
         End If
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -455,11 +455,11 @@ Public Class Frm_stcode
             End If
         End If
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
         End Select
         myReport = New StiReport()
@@ -475,13 +475,13 @@ Public Class Frm_stcode
 
             mySelect = "Select * From Stcode Order By Stcode"
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter
                     myAdapter.SelectCommand = New OleDbCommand(mySelect, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlClient.SqlDataAdapter
                     myAdapter.SelectCommand = New SqlClient.SqlCommand(mySelect, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
                     myAdapter.SelectCommand = New MySql.Data.MySqlClient.MySqlCommand(mySelect, myConn)
             End Select
@@ -559,13 +559,13 @@ Public Class Frm_stcode
             Exit Sub
         End If
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
                 myCmd = New OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select

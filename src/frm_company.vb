@@ -21,13 +21,13 @@ Public Class Frm_company
         '------------Select Database Type------(0-ACCESS,1-SQL Server,2-MySQL)--------
         Select Case myDatabasetype
             ' Only 0, 1 and 2 are handled. Any other value leaves myConn and myCmd as they were.
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDb.OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -113,7 +113,7 @@ Public Class Frm_company
     Private Sub Frm_company_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter was already turned into Tab in KeyDown, so its character is not passed on to the
         ' control.
-        If e.KeyChar = ChrW(13) Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Return) Then e.Handled = True
     End Sub
 
     Private Sub ToolStripExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripExit.Click
@@ -136,13 +136,13 @@ Public Class Frm_company
         End If
         '------------Select Database Type------(0-ACCESS,1-SQL Server,2-MySQL)--------
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDb.OleDbCommand
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
@@ -173,7 +173,7 @@ Public Class Frm_company
             myStr &= "Settax=@Settax,"
             myStr &= "Taxrate=" & TxtTaxrate.Value & " "
             'แปลงค่าให้สามารถประมวณผลได้สำหรับ mysql
-            If myDatabasetype = 2 Then
+            If myDatabasetype = DatabaseType.Mysql Then
                 myStr = Replace(myStr, "\", "\\\")
             End If
             With myCmd

@@ -19,11 +19,11 @@ Public Class Frm_seekstcode
     End Sub
     Private Sub SeekData()
         Select Case myDatabasetype
-            Case 0
+            Case DatabaseType.MicrosoftAccess
                 myConn = New OleDbConnection
-            Case 1
+            Case DatabaseType.Mssql
                 myConn = New SqlClient.SqlConnection
-            Case 2
+            Case DatabaseType.Mysql
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
         End Select
         Dim mySQL As String = ""
@@ -43,13 +43,13 @@ Public Class Frm_seekstcode
             End With
             Dim myCmd As Object = Nothing
             Select Case myDatabasetype
-                Case 0
+                Case DatabaseType.MicrosoftAccess
                     myAdapter = New OleDbDataAdapter
                     myCmd = New OleDbCommand(mySQL, myConn)
-                Case 1
+                Case DatabaseType.Mssql
                     myAdapter = New SqlClient.SqlDataAdapter
                     myCmd = New SqlClient.SqlCommand(mySQL, myConn)
-                Case 2
+                Case DatabaseType.Mysql
                     myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
                     myCmd = New MySql.Data.MySqlClient.MySqlCommand(mySQL, myConn)
             End Select

@@ -112,7 +112,7 @@ Module myModule
     ''' A whole date literal for Between: #MM/dd/yyyy# for Access, 'yyyy-MM-dd' for the others.
     ''' </summary>
     Public Function SeekDate(ByVal Days As Date) As String
-        If myDatabasetype = 0 Then
+        If myDatabasetype = DatabaseType.MicrosoftAccess Then
             Return "#" & Days.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
         End If
         Return "'" & CheckDate(Days) & "'"
