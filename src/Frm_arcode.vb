@@ -636,7 +636,6 @@ Public Class Frm_arcode
                 Dim myReader As Object = .ExecuteReader
 
                 myReader.Read()
-                Dim mCheckData As String = ""
                 ' A match switches the form to Edit mode, so the next save updates this code
                 ' instead of inserting it; a new code switches it back to Add.
                 If myReader.HasRows Then

@@ -5,12 +5,8 @@ Public Class Frm_calcreduce
         myFormParameterStrB = ""
     End Sub
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
-        Dim i, j As Decimal
-        j = 0
-        i = 0
-
+        Dim j As Decimal
         j = CDec(Calc.Text) 'ส่วนลด
-        i = j
 
         ' Percent of the bill: an amount of 1,500 with 10 in the calculator gives 150.
         myFormParameterStrA = (TxtAmount.Value * j) / 100 ' ผลลัพธ์ลดส่วน %

@@ -131,7 +131,7 @@ Public Class Frm_freebill
         Finally
             ' This runs even when reading throws, so the file is released either way.
             If Not myFile Is Nothing Then
-                CType(myFile, IDisposable).Dispose()
+                myFile.Dispose()
             End If
         End Try
 

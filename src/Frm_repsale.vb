@@ -167,15 +167,6 @@ Public Class Frm_repsale
         Me.TxtBeginday.DateTime = Date.Now : Me.TxtEndday.DateTime = Date.Now
         Me.TxtBeginday.Visible = True : Me.TxtEndday.Visible = True
 
-        Dim strYear As String = ""
-        ' Converts to a Buddhist-era year by adding 543, so 2024 becomes 2567. A year already at
-        ' 2500 or more is taken as Buddhist era and kept as is.
-        If Year(Date.Now) < 2500 Then
-            strYear = Year(Date.Now) + 543
-        Else
-            strYear = Year(Date.Now)
-        End If
-
         ' SelectedIndex 0 requires each combo to hold at least one item.
         Me.ComboTaxtype.Visible = False : Me.ComboTaxtype.SelectedIndex = 0
         Me.ComboSaletype.Visible = False : Me.ComboSaletype.SelectedIndex = 0

@@ -22,14 +22,8 @@ Partial Public Class Frm_sale
     End Function
 
     Private Sub AddData()
-        Dim i, j, u, t, iRow As Integer
+        Dim i, j, u As Integer
         Dim sSql As String
-        Dim Mydr As OleDbDataReader
-        Dim myTrans As OleDbTransaction
-        Dim msqldr As SqlDataReader
-        Dim msqlTr As SqlTransaction
-        Dim myMyDr As MySql.Data.MySqlClient.MySqlDataReader
-        Dim myTa As MySql.Data.MySqlClient.MySqlTransaction
 
         'Check data
 
@@ -113,7 +107,7 @@ Partial Public Class Frm_sale
 
             ' This check uses the number as typed. Any running number assigned below is not
             ' checked again.
-            sSql = "Select * From  Salehead Where Docno=" & SqlParam(CStr(TxtDocno.Text & ""))
+            sSql = "Select * From  Salehead Where Docno=" & SqlParam(TxtDocno.Text & "")
 
             With myCmd
                 .CommandType = CommandType.Text
@@ -195,35 +189,35 @@ Partial Public Class Frm_sale
                    " Totalreducepercent,Totalreducemoney,Totalall,Totaltrade,Totaltax," & _
                    " Comments) "
 
-            sSql = sSql & "Values (" & SqlParam(CStr(TxtDocno.Text & "")) & ","
+            sSql = sSql & "Values (" & SqlParam(TxtDocno.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtRefdoc.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtRefdoc.Text & "") & ","
 
             ' Dates and the numeric totals are put into the SQL text directly and take no
             ' parameter slot, so the positional order of the "?" markers is not affected.
             sSql = sSql & "'" & CheckDate(TxtDays.DateTime) & "',"
 
-            sSql = sSql & "" & SqlParam(CStr(TxtTimes.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtTimes.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArcode.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArcode.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArtitle.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArtitle.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArname.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArname.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtAraddr1.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtAraddr1.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtAraddr2.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtAraddr2.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtAremail.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtAremail.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArtel.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArtel.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArfax.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArfax.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtArtaxid.Text & "")) & ","
+            sSql = sSql & "" & SqlParam(TxtArtaxid.Text & "") & ","
 
-            sSql = sSql & "" & SqlParam(CStr(Trim(TxtArbranchcode.Text) & "")) & ","
+            sSql = sSql & "" & SqlParam(Trim(TxtArbranchcode.Text) & "") & ","
 
             ' Only the leading code character is stored, not the display text.
             sSql = sSql & "" & SqlParam(Mid(ComboSaletype.Text, 1, 1)) & ","      'แยกเอาเฉพาะ รหัส
@@ -248,7 +242,7 @@ Partial Public Class Frm_sale
 
             sSql = sSql & "" & TxtTotaltax.Value & ","
 
-            sSql = sSql & "" & SqlParam(CStr(TxtComments.Text & "")) & ")"
+            sSql = sSql & "" & SqlParam(TxtComments.Text & "") & ")"
 
             With myCmd
                 .CommandType = CommandType.Text
@@ -275,7 +269,7 @@ Partial Public Class Frm_sale
                            " Quan,Price,Sumprice," & _
                            " Reduceitempercent,Reduceitemmoney,Amount)"
 
-                    sSql = sSql & " Values (" & SqlParam(CStr(TxtDocno.Text & "")) & ","
+                    sSql = sSql & " Values (" & SqlParam(TxtDocno.Text & "") & ","
                     sSql = sSql & "" & j + 1 & ","
                     sSql = sSql & "" & SqlParam(CStr(GridView.GetFocusedRowCellValue("Stcode") & "")) & ","
                     sSql = sSql & "" & SqlParam(CStr(GridView.GetFocusedRowCellValue("Stdes") & "")) & ","

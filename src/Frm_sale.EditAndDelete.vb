@@ -42,13 +42,6 @@ Partial Public Class Frm_sale
         End If
 
         Dim i As Integer
-        Dim SqlDr As OleDbDataReader
-        Dim CmdTran As OleDb.OleDbTransaction
-        Dim SqlDr1 As SqlDataReader
-        Dim CmdTran1 As SqlClient.SqlTransaction
-        Dim SqlDr2 As MySqlDataReader
-        Dim CmdTran2 As MySqlTransaction
-
         Dim SqlCmd As String
         Dim j As Integer = 0
 
@@ -240,12 +233,6 @@ Partial Public Class Frm_sale
         End If
 
         Dim SqlCmd As String
-        Dim CmdTran As OleDb.OleDbTransaction
-        Dim SqlDr As OleDbDataReader
-        Dim CmdTran1 As SqlClient.SqlTransaction
-        Dim SqlDr1 As SqlDataReader
-        Dim CmdTran2 As MySqlTransaction
-        Dim SqlDr2 As MySqlDataReader
 
         Select Case myDatabasetype
             Case DatabaseType.MicrosoftAccess

@@ -82,26 +82,26 @@ Partial Public Class Frm_sale
             ' report instance.
             Rep.Compile()
 
-            Rep("Companyname") = CType(myCompanyName, String)
-            Rep("Companyaddr1") = CType(myCompanyAddr1, String)
-            Rep("Companyaddr2") = CType(myCompanyAddr2, String)
-            Rep("Companytel") = CType(myCompanyTel, String)
-            Rep("Companysname") = CType(myCompanySName, String)
-            Rep("Companyfax") = CType(myCompanyFax, String)
-            Rep("Companymail") = CType(myCompanyMail, String)
-            Rep("Companyreg") = CType(myCompanyReg, String)
-            Rep("Companytax") = CType(myCompanyTax, String)
-            Rep("Companyweb") = CType(myCompanyWeb, String)
+            Rep("Companyname") = myCompanyName
+            Rep("Companyaddr1") = myCompanyAddr1
+            Rep("Companyaddr2") = myCompanyAddr2
+            Rep("Companytel") = myCompanyTel
+            Rep("Companysname") = myCompanySName
+            Rep("Companyfax") = myCompanyFax
+            Rep("Companymail") = myCompanyMail
+            Rep("Companyreg") = myCompanyReg
+            Rep("Companytax") = myCompanyTax
+            Rep("Companyweb") = myCompanyWeb
             ' The amount in Thai words is filled only for the TH language. Other languages still
             ' set the variable, to an empty string, so the layout always finds it.
             If myLanguage = "TH" Then
-                Rep("Thaibaht") = CType(ThaiBaht(TxtTotalall.Value), String)
+                Rep("Thaibaht") = ThaiBaht(TxtTotalall.Value)
             Else
                 Rep("Thaibaht") = ""
             End If
             ' The data set is registered under the table name View_sale, which the report's data
             ' source must match.
-            Rep.RegData(CType(myDs, DataSet))
+            Rep.RegData(myDs)
             If mChkprintdata = "P" Then
                 Rep.Show()
             Else
@@ -180,7 +180,6 @@ Partial Public Class Frm_sale
     Private Sub ShowArcode(ByVal SeekCode As String)
         Dim myDr As Object
         Dim strSQL As String
-        Dim Temp As String
         ' An empty code returns without touching the customer fields.
         If SeekCode.Length = 0 Then Exit Sub
         'กำหนด 
@@ -214,7 +213,6 @@ Partial Public Class Frm_sale
             ' Read runs before HasRows is checked. When no customer matches, the fields keep their
             ' previous contents, and only the first matching row is used.
             myDr.Read()
-            Temp = ""
             If myDr.HasRows = True Then
                 TxtArcode.Text = myDr.Item("Arcode")
                 TxtArtitle.Text = myDr.Item("Artitle") & ""
@@ -238,8 +236,6 @@ Partial Public Class Frm_sale
     Private Sub ShowStcode(ByVal SeekCode As String)
         Dim myDr As Object
         Dim strSQL As String
-        Dim Temp, Stcode, Oldvalue As String
-        Dim Amount As Decimal
         ' Codes made only of spaces are skipped here, while ShowArcode checks only for an empty
         ' string.
         If Trim(SeekCode).Length = 0 Then Exit Sub
@@ -277,12 +273,7 @@ Partial Public Class Frm_sale
             End With
 
             myDr.Read()
-            Stcode = ""
-            Temp = ""
-            Oldvalue = ""
-            Amount = 0
             If myDr.HasRows = True Then
-                Stcode = myDr.Item("Stcode")
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Stcode"), myDr.Item("Stcode"))
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Stdes"), myDr.Item("Stdes"))
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Usecount"), myDr.Item("Usecount"))

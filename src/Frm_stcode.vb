@@ -16,7 +16,6 @@ Public Class Frm_stcode
     Dim mAddMsg As String = "ต้องการบันทึกข้อมูลนี้หรือไม่ ? "
     Dim mEditMsg As String = "ต้องการแก้ไขข้อมูลนี้หรือไม่ ? "
     Dim mDeleteMsg As String = "ต้องการลบข้อมูลนี้หรือไม่ ? "
-    Dim StddMsg As String = "ต้องการบันทึกข้อมูลนี้หรือไม่ ? "
     Dim mWarningMsg As String = "ไม่มีการป้อนข้อมูลโปรดตรวจสอบ !"
     Dim mWarningPDMsg As String = "ไม่มีการป้อนข้อมูลรหัสสินค้าโปรดตรวจสอบ !"
     Dim mWarningCountMsg As String = "ไม่มีการป้อนข้อมูลหน่วยนับโปรดตรวจสอบ !"
@@ -129,7 +128,7 @@ Public Class Frm_stcode
             Exit Sub
         End If
 
-        If MessageBox.Show(StddMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+        If MessageBox.Show(mAddMsg, "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
         Select Case myDatabasetype
@@ -143,8 +142,7 @@ Public Class Frm_stcode
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
-        Dim dbTypeDefault As OleDbType = Nothing
-        myDbType = dbTypeDefault
+        myDbType = Nothing
         mySelect = ""
         Try
             With myConn
@@ -262,8 +260,7 @@ Public Class Frm_stcode
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
                 myCmd = New MySql.Data.MySqlClient.MySqlCommand
         End Select
-        Dim dbTypeDefault As OleDbType = Nothing
-        myDbType = dbTypeDefault
+        myDbType = Nothing
         mySelect = ""
         Try
 
@@ -552,9 +549,7 @@ Public Class Frm_stcode
 
     Private Sub ShowStcode(ByVal SeekCode As String)
         Dim mySelect As String
-        Dim dsStcode As DataSet
         Dim drStcode As Object
-        Dim Mysubstr, subsubstr As String
         If SeekCode.Length = 0 Then
             Exit Sub
         End If
@@ -588,8 +583,6 @@ Public Class Frm_stcode
                 drStcode = .ExecuteReader()
             End With
             drStcode.Read()
-            Mysubstr = ""
-            subsubstr = ""
             ' Edit mode is set when a row exists, Add when none does. A null column fails the
             ' implicit string or number conversion and is reported by the Catch below.
             If drStcode.HasRows = True Then
