@@ -574,7 +574,7 @@ Public Class Frm_arcode
     ''' Leaving the code box with any non-empty text looks the customer up. If nothing matches, the
     ''' fields and mode stay unchanged.
     ''' </summary>
-    Private Sub TxtStcode_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtArcode.Leave
+    Private Sub TxtArcode_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtArcode.Leave
 
         If Me.TxtArcode.Text.Length > 0 Then
             Call ShowArcode(Me.TxtArcode.Text)

@@ -4,7 +4,7 @@ Public Class Frm_calcreduce
         myFormParameterStrA = ""
         myFormParameterStrB = ""
     End Sub
-    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
+    Private Sub BtnReducepercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
         Dim j As Decimal
         j = CDec(Calc.Text) 'ส่วนลด
 

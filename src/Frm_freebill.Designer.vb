@@ -64,11 +64,11 @@ Partial Class Frm_freebill
         Me.TileGroup2 = New DevExpress.XtraEditors.TileGroup()
         Me.TileItemBill = New DevExpress.XtraEditors.TileItem()
         Me.TileItemArcode = New DevExpress.XtraEditors.TileItem()
-        Me.TileItem1 = New DevExpress.XtraEditors.TileItem()
+        Me.TileItemStcode = New DevExpress.XtraEditors.TileItem()
         Me.TileItemMusic = New DevExpress.XtraEditors.TileItem()
         Me.TileItemChild = New DevExpress.XtraEditors.TileItem()
         Me.TileItemReport = New DevExpress.XtraEditors.TileItem()
-        Me.TileItemLogin = New DevExpress.XtraEditors.TileItem()
+        Me.TileItemCompany = New DevExpress.XtraEditors.TileItem()
         Me.TileItemCalc = New DevExpress.XtraEditors.TileItem()
         Me.TileItemWeb = New DevExpress.XtraEditors.TileItem()
         Me.TileItemConnectDB = New DevExpress.XtraEditors.TileItem()
@@ -255,11 +255,11 @@ Partial Class Frm_freebill
         '
         Me.TileGroup2.Items.Add(Me.TileItemBill)
         Me.TileGroup2.Items.Add(Me.TileItemArcode)
-        Me.TileGroup2.Items.Add(Me.TileItem1)
+        Me.TileGroup2.Items.Add(Me.TileItemStcode)
         Me.TileGroup2.Items.Add(Me.TileItemMusic)
         Me.TileGroup2.Items.Add(Me.TileItemChild)
         Me.TileGroup2.Items.Add(Me.TileItemReport)
-        Me.TileGroup2.Items.Add(Me.TileItemLogin)
+        Me.TileGroup2.Items.Add(Me.TileItemCompany)
         Me.TileGroup2.Items.Add(Me.TileItemCalc)
         Me.TileGroup2.Items.Add(Me.TileItemWeb)
         Me.TileGroup2.Items.Add(Me.TileItemConnectDB)
@@ -291,13 +291,13 @@ Partial Class Frm_freebill
         Me.TileItemArcode.Id = 12
         Me.TileItemArcode.Name = "TileItemArcode"
         '
-        'TileItem1
+        'TileItemStcode
         '
-        Me.TileItem1.BackgroundImage = CType(resources.GetObject("TileItem1.BackgroundImage"), System.Drawing.Image)
+        Me.TileItemStcode.BackgroundImage = CType(resources.GetObject("TileItemStcode.BackgroundImage"), System.Drawing.Image)
         TileItemElement4.Text = "รหัสสินค้า"
-        Me.TileItem1.Elements.Add(TileItemElement4)
-        Me.TileItem1.Id = 13
-        Me.TileItem1.Name = "TileItem1"
+        Me.TileItemStcode.Elements.Add(TileItemElement4)
+        Me.TileItemStcode.Id = 13
+        Me.TileItemStcode.Name = "TileItemStcode"
         '
         'TileItemMusic
         '
@@ -337,14 +337,14 @@ Partial Class Frm_freebill
         Me.TileItemReport.Id = 1
         Me.TileItemReport.Name = "TileItemReport"
         '
-        'TileItemLogin
+        'TileItemCompany
         '
         TileItemElement2.Image = CType(resources.GetObject("TileItemElement10.Image"), System.Drawing.Image)
         TileItemElement2.ImageAlignment = DevExpress.XtraEditors.TileItemContentAlignment.MiddleCenter
         TileItemElement2.Text = "ค่าเริ่มต้นระบบ"
-        Me.TileItemLogin.Elements.Add(TileItemElement2)
-        Me.TileItemLogin.Id = 2
-        Me.TileItemLogin.Name = "TileItemLogin"
+        Me.TileItemCompany.Elements.Add(TileItemElement2)
+        Me.TileItemCompany.Id = 2
+        Me.TileItemCompany.Name = "TileItemCompany"
         '
         'TileItemCalc
         '
@@ -449,7 +449,7 @@ Partial Class Frm_freebill
     Friend WithEvents TileControl As DevExpress.XtraEditors.TileControl
     Friend WithEvents TileGroup2 As DevExpress.XtraEditors.TileGroup
     Friend WithEvents TileItemReport As DevExpress.XtraEditors.TileItem
-    Friend WithEvents TileItemLogin As DevExpress.XtraEditors.TileItem
+    Friend WithEvents TileItemCompany As DevExpress.XtraEditors.TileItem
     Friend WithEvents TileItemExit As DevExpress.XtraEditors.TileItem
     Friend WithEvents TileItemConnectDB As DevExpress.XtraEditors.TileItem
     Friend WithEvents TileItemHelp As DevExpress.XtraEditors.TileItem
@@ -472,6 +472,6 @@ Partial Class Frm_freebill
     Friend WithEvents TileItemMusic As DevExpress.XtraEditors.TileItem
     Friend WithEvents WindowsMediaPlayer As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents TileItemArcode As DevExpress.XtraEditors.TileItem
-    Friend WithEvents TileItem1 As DevExpress.XtraEditors.TileItem
+    Friend WithEvents TileItemStcode As DevExpress.XtraEditors.TileItem
 
 End Class

@@ -60,15 +60,15 @@ Public Class Frm_freebill
 
     Private Sub TimerLogin_Tick(sender As System.Object, e As System.EventArgs) Handles TimerLogin.Tick
 
-        Dim mySrver As String = ""
-        Dim myDatanm As String = ""
-        Dim myDatawn As String = ""
-        Dim myDatapw As String = ""
+        Dim myServer As String = ""
+        Dim myDataname As String = ""
+        Dim myUser As String = ""
+        Dim myPassword As String = ""
         Dim myDtpath As String = Application.StartupPath & "\DatabaseOption.txt"
-        Dim myDatawi As String = "S"
+        Dim myAuthentication As String = "S"
         Dim myReadwrite As String = ""
         Dim cntLine As Integer
-        Dim myDatabs As String = ""
+        Dim myDatabase As String = ""
 
         ' The timer is switched off first so that the load runs once, two seconds after the form
         ' appears.
@@ -99,19 +99,19 @@ Public Class Frm_freebill
                     End If
                 End If
                 If cntLine = 1 Then
-                    myDatanm = myline
+                    myDataname = myline
                 End If
                 If cntLine = 2 Then
-                    mySrver = myline
+                    myServer = myline
                 End If
                 If cntLine = 3 Then
-                    myDatabs = myline
+                    myDatabase = myline
                 End If
                 If cntLine = 4 Then
-                    myDatawn = myline
+                    myUser = myline
                 End If
                 If cntLine = 5 Then
-                    myDatapw = myline
+                    myPassword = myline
                 End If
                 If cntLine = 6 Then
                     If myline = "0" Then
@@ -121,7 +121,7 @@ Public Class Frm_freebill
                     End If
                 End If
                 If cntLine = 7 Then
-                    myDatawi = myline
+                    myAuthentication = myline
                 End If
                 myline = myFile.ReadLine()
                 cntLine = cntLine + 1
@@ -143,32 +143,32 @@ Public Class Frm_freebill
         End If
 
         If myDatabasetype = DatabaseType.MicrosoftAccess Then
-            myDatanm = Application.StartupPath & "\Data\ZendaVio.mdb"
-            myStrConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & myDatanm
+            myDataname = Application.StartupPath & "\Data\ZendaVio.mdb"
+            myStrConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & myDataname
         End If
         If myDatabasetype = DatabaseType.Mssql Then
-            If myDatawi = "S" Then
+            If myAuthentication = "S" Then
                 Dim cno As Integer = 0
                 Dim cni As Integer = 0
                 For cni = 0 To 9
                     ' A server name starting with a digit, or with ":" as its fifth character,
                     ' takes the TCP form with port 1433. Any other name, such as "SRV\SQL", takes
                     ' the plain form.
-                    If Mid(mySrver, 1, 1) = CStr(cni) Then cno = 1
+                    If Mid(myServer, 1, 1) = CStr(cni) Then cno = 1
                 Next
-                If Mid(mySrver, 5, 1) = ":" Then cno = 1
+                If Mid(myServer, 5, 1) = ":" Then cno = 1
                 If cno = 0 Then
-                    myStrConn = "Data Source=" & mySrver & ";Initial Catalog=" & myDatabs & ";"
-                    myStrConn = myStrConn & "Persist Security Info=True;User ID=" & myDatawn & ";Password=" & myDatapw
+                    myStrConn = "Data Source=" & myServer & ";Initial Catalog=" & myDatabase & ";"
+                    myStrConn = myStrConn & "Persist Security Info=True;User ID=" & myUser & ";Password=" & myPassword
                 Else
-                    myStrConn = "Data Source=" & mySrver & ",1433;Network Library=DBMSSOCN;"
-                    myStrConn = myStrConn & "Initial Catalog=" & myDatabs & ";User ID=" & myDatawn & ";Password=" & myDatapw & ";"
+                    myStrConn = "Data Source=" & myServer & ",1433;Network Library=DBMSSOCN;"
+                    myStrConn = myStrConn & "Initial Catalog=" & myDatabase & ";User ID=" & myUser & ";Password=" & myPassword & ";"
                 End If
             Else
                 ' Any mode other than "S" uses Windows authentication, so the user and password
                 ' lines are not used.
-                myStrConn = "Data Source=" & mySrver & ";"
-                myStrConn = myStrConn & "Initial Catalog=" & myDatabs & ";"
+                myStrConn = "Data Source=" & myServer & ";"
+                myStrConn = myStrConn & "Initial Catalog=" & myDatabase & ";"
                 myStrConn = myStrConn & "integrated Security=SSPI;"
                 myStrConn = myStrConn & "Persist Security info=False;"
                 myStrConn = myStrConn & "Trusted_Connection=Yes;"
@@ -176,8 +176,8 @@ Public Class Frm_freebill
         End If
         If myDatabasetype = DatabaseType.Mysql Then
             ' The MySQL port is fixed at 3306, whatever the server line holds.
-            myStrConn = "Server=" & mySrver & ";Port=3306;Database=" & myDatabs & ";"
-            myStrConn = myStrConn & "Uid=" & myDatawn & ";Pwd=" & myDatapw & ";"
+            myStrConn = "Server=" & myServer & ";Port=3306;Database=" & myDatabase & ";"
+            myStrConn = myStrConn & "Uid=" & myUser & ";Pwd=" & myPassword & ";"
         End If
 
         Try
@@ -204,13 +204,13 @@ Public Class Frm_freebill
             PictureBoxOn.Visible = True
 
             If myDatabasetype = DatabaseType.MicrosoftAccess Then
-                LabelStatus.Text = "C : Connect status : Access Database [ " & myDatanm & " ]"
+                LabelStatus.Text = "C : Connect status : Access Database [ " & myDataname & " ]"
             End If
             If myDatabasetype = DatabaseType.Mssql Then
-                LabelStatus.Text = "C : Connect status : SQL Server [ Server Name : " & mySrver & " ]  [ Database Name : " & myDatabs & " ]"
+                LabelStatus.Text = "C : Connect status : SQL Server [ Server Name : " & myServer & " ]  [ Database Name : " & myDatabase & " ]"
             End If
             If myDatabasetype = DatabaseType.Mysql Then
-                LabelStatus.Text = "C : Connect status : MySQL [ Server Name : " & mySrver & " ]  [ Database Name : " & myDatabs & " ]"
+                LabelStatus.Text = "C : Connect status : MySQL [ Server Name : " & myServer & " ]  [ Database Name : " & myDatabase & " ]"
             End If
 
             Cursor.Current = Cursors.Default
@@ -343,7 +343,7 @@ Public Class Frm_freebill
         End If
     End Sub
 
-    Private Sub TileItemLogin_ItemClick(sender As System.Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItemLogin.ItemClick
+    Private Sub TileItemLogin_ItemClick(sender As System.Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItemCompany.ItemClick
         Dim myCt As Boolean
         If Mid(LabelStatus.Text, 1, 1) = "N" Then
             MessageBox.Show(mConnectMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -416,7 +416,7 @@ Public Class Frm_freebill
         End Try
     End Sub
 
-    Private Sub TileItem1_ItemClick(sender As System.Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItem1.ItemClick
+    Private Sub TileItem1_ItemClick(sender As System.Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItemStcode.ItemClick
         Dim myCt As Boolean
         If Mid(LabelStatus.Text, 1, 1) = "N" Then
             MessageBox.Show(mConnectMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -21,7 +21,7 @@ Public Class Frm_repsale
         mFormtext = Me.Text
 
         SetLanguage()
-        CleckPermission()
+        CheckPermission()
         ClearText()
     End Sub
 
@@ -94,7 +94,7 @@ Public Class Frm_repsale
     ''' myDatabasetype chooses the provider: 0 is OleDb, 1 is SqlClient and 2 is MySQL. The form's
     ''' Name is the key into the Permission table.
     ''' </summary>
-    Private Sub CleckPermission()
+    Private Sub CheckPermission()
         Select Case myDatabasetype
             Case DatabaseType.MicrosoftAccess : myConn = New OleDbConnection : myCmd = New OleDbCommand
             Case DatabaseType.Mssql : myConn = New SqlConnection : myCmd = New SqlCommand

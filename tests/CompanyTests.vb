@@ -11,7 +11,7 @@ Public Class CompanyTests
                    Db("UPDATE Company SET Companyname = 'Test Co', Companyshortname = 'TC', Companyaddr1 = 'A1', Companyaddr2 = 'A2', " &
                       "Companytel = 'T', Companyfax = 'F', Companymail = 'M', Companyweb = 'W', Companytax = 'X', Companyreg = 'R', " &
                       "Settax = '2', Taxrate = 10; UPDATE Docno SET Saledocrun = 12")
-                   Dim f = OpenTile(Of Frm_company)("TileItemLogin")
+                   Dim f = OpenTile(Of Frm_company)("TileItemCompany")
                    Assert.Equal({"Test Co", "TC", "A1", "A2", "T", "F", "M", "W", "X", "R"},
                                 {f.TxtCompanyname.Text, f.TxtCompanyshortname.Text, f.TxtCompanyaddr1.Text, f.TxtCompanyaddr2.Text,
                                  f.TxtCompanytel.Text, f.TxtCompanyfax.Text, f.TxtCompanymail.Text, f.TxtCompanyweb.Text,
@@ -26,7 +26,7 @@ Public Class CompanyTests
     Public Sub C2_SaveWritesBothAndANewBillFollows()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim f = OpenTile(Of Frm_company)("TileItemLogin")
+                   Dim f = OpenTile(Of Frm_company)("TileItemCompany")
                    f.TxtCompanyname.Text = "New Co"
                    f.ComboSettax.SelectedIndex = 2
                    f.TxtTaxrate.Value = 10
@@ -51,7 +51,7 @@ Public Class CompanyTests
     Public Sub C2_FailedSaveChangesNeither()
         Ui.Run(Sub()
                    ResetDb()
-                   Dim f = OpenTile(Of Frm_company)("TileItemLogin")
+                   Dim f = OpenTile(Of Frm_company)("TileItemCompany")
                    Dim name = myCompanyName
                    f.TxtCompanyname.Text = "New Co"
                    f.TxtSaledocrun.Value = 99999999999D

@@ -12,7 +12,7 @@ Public Class CustomerProductTests
     End Function
 
     Private Function Product() As Frm_stcode
-        Return OpenTile(Of Frm_stcode)("TileItem1")
+        Return OpenTile(Of Frm_stcode)("TileItemStcode")
     End Function
 
     <Fact>

@@ -1,7 +1,7 @@
 Public Class MainWindowTests
 
     Private Const ConnectMsg As String = "ไม่สามารถติดต่อกับฐานข้อมูล โปรดตรวจสอบ ! "
-    Private ReadOnly DatabaseTiles As String() = {"TileItemBill", "TileItemArcode", "TileItem1", "TileItemReport", "TileItemLogin"}
+    Private ReadOnly DatabaseTiles As String() = {"TileItemBill", "TileItemArcode", "TileItemStcode", "TileItemReport", "TileItemCompany"}
 
     <Fact>
     Public Sub StartConnectsAndLoadsCompany()
